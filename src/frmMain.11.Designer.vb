@@ -1,0 +1,64 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbDTMFOnTime As System.Windows.Forms.RichTextBox
+    Public WithEvents rbDTMFStartDly As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbDTMFStartDly As System.Windows.Forms.RichTextBox
+    Public WithEvents cmdDTMFTune As System.Windows.Forms.Button
+    Friend WithEvents rtbTwoToneEnStartDel As System.Windows.Forms.RichTextBox
+    Public WithEvents rbDTMF_NBDev As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbSidetoneLvl As System.Windows.Forms.RichTextBox
+    Public WithEvents rbTwoToneEnStartDel As System.Windows.Forms.RadioButton
+    Public WithEvents rbSidetoneLvl As System.Windows.Forms.RadioButton
+    Public WithEvents _lblFreq_0 As System.Windows.Forms.Label
+    Friend WithEvents pnlPower As System.Windows.Forms.Panel
+    Friend WithEvents lblPower As System.Windows.Forms.Label
+    Friend WithEvents pnlPower2 As System.Windows.Forms.Panel
+    Friend WithEvents rtbHighPwrBal As System.Windows.Forms.RichTextBox
+    Public WithEvents rbDigitalPwr As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbLowPwrBal As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDigitalPwr As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_22 As System.Windows.Forms.RadioButton
+    Public WithEvents _OptSelect_23 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbPowerHelp As System.Windows.Forms.RichTextBox
+    Public WithEvents rbAnalogPwr As System.Windows.Forms.RadioButton
+    Public WithEvents cmdPowerCancel As System.Windows.Forms.Button
+    Friend WithEvents rtbAnalogPwr As System.Windows.Forms.RichTextBox
+    Public WithEvents cmdPowerSave As System.Windows.Forms.Button
+    Public WithEvents hsbPowerAdjust As System.Windows.Forms.HScrollBar
+    Public WithEvents cmdPowerTune As System.Windows.Forms.Button
+    Public WithEvents _lbl2_1 As System.Windows.Forms.Label
+    Friend WithEvents pnlDev As System.Windows.Forms.Panel
+    Friend WithEvents lblDev As System.Windows.Forms.Label
+    Friend WithEvents pnlDev2 As System.Windows.Forms.Panel
+    Public WithEvents _OptSelect_10 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbVoiceQCWB As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbVoiceWB As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDigitalDev As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_11 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbVoiceQCNB As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbVoiceDevHelp As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbVoiceNB As System.Windows.Forms.RichTextBox
+    Public WithEvents cmdVoiceCancel As System.Windows.Forms.Button
+    Public WithEvents rbVoiceQCNB As System.Windows.Forms.RadioButton
+    Public WithEvents rbDigitalDev As System.Windows.Forms.RadioButton
+    Public WithEvents cmdVoiceSave As System.Windows.Forms.Button
+    Public WithEvents hsVoice As System.Windows.Forms.HScrollBar
+    Public WithEvents rbVoiceNB As System.Windows.Forms.RadioButton
+    Public WithEvents cmdVoiceTune As System.Windows.Forms.Button
+    Public WithEvents lblCustID As System.Windows.Forms.Label
+    Friend WithEvents pnlTone As System.Windows.Forms.Panel
+    Friend WithEvents lblTone As System.Windows.Forms.Label
+    Friend WithEvents pnlTone2 As System.Windows.Forms.Panel
+    Friend WithEvents rtbQCDevWB As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbQCDevNB As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbQCDevHlp As System.Windows.Forms.RichTextBox
+    Public WithEvents cmdCancel_3 As System.Windows.Forms.Button
+    Public WithEvents _cmdTune_3 As System.Windows.Forms.Button
+    Public WithEvents _cmdSave_3 As System.Windows.Forms.Button
+    Public WithEvents rbQCDevNB As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlFreq As System.Windows.Forms.Panel
+    Friend WithEvents lblFreq As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblTurnOnVol As System.Windows.Forms.Label
+    Public WithEvents cmbTurnOnVol As System.Windows.Forms.ComboBox
+    Public WithEvents chkTurnOn2Chan1 As System.Windows.Forms.CheckBox
+    Public WithEvents chkAlwaysOn As System.Windows.Forms.CheckBox
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents rtbDMR_CallbackTime As System.Windows.Forms.RichTextBox
+    Public WithEvents lblDMR_CallbackTime As System.Windows.Forms.Label
+    Public WithEvents lblDMR_CallbackTimeUOM As System.Windows.Forms.Label
+    Public WithEvents lblTXTimeOutUOM As System.Windows.Forms.Label
+    Friend WithEvents rtbToneDel As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_InactivityTime As System.Windows.Forms.RichTextBox
+    Public WithEvents chkResetBeep As System.Windows.Forms.CheckBox
+    Public WithEvents lblToneDel As System.Windows.Forms.Label
+    Public WithEvents _LblUOM_4 As System.Windows.Forms.Label
+    Public WithEvents optNone As System.Windows.Forms.RadioButton
+    Public WithEvents optDoorBell As System.Windows.Forms.RadioButton
+    Public WithEvents optRingtone As System.Windows.Forms.RadioButton
+    Friend WithEvents chkManagerLO As System.Windows.Forms.CheckBox
+    Public WithEvents lbl_InactivityTime As System.Windows.Forms.Label
+    Public WithEvents _LblUOM_1 As System.Windows.Forms.Label
+    Friend WithEvents lblCallToneType As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Public WithEvents rbAutoTurnOff As System.Windows.Forms.RadioButton
+    Public WithEvents rbIntercom As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_R_seriesRX_Mode As System.Windows.Forms.Label
+    Friend WithEvents pnlCallToneType As System.Windows.Forms.Panel
+    Friend WithEvents cmbSelCall As System.Windows.Forms.ComboBox
+    Friend WithEvents rtbScan_2 As System.Windows.Forms.RichTextBox
+    Public WithEvents chkPriority As System.Windows.Forms.CheckBox
+    Public WithEvents chkPTTJump As System.Windows.Forms.CheckBox
+    Public WithEvents chkPriorityBeeps As System.Windows.Forms.CheckBox
+    Public WithEvents lblScanLook As System.Windows.Forms.Label
+    Public WithEvents lblScanLookUOM As System.Windows.Forms.Label
+    Public WithEvents chkLastActChBeep As System.Windows.Forms.CheckBox
+    Public WithEvents chkChnlBlocking As System.Windows.Forms.CheckBox
+    Public WithEvents lblScanResDel As System.Windows.Forms.Label
+    Public WithEvents lblResDelAftTx As System.Windows.Forms.Label
+    Public WithEvents lblScanResDelUOM As System.Windows.Forms.Label
+    Public WithEvents lblResDelAftTxUOM As System.Windows.Forms.Label
+    Friend WithEvents rtbResDelAftTx As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbScanResDel As System.Windows.Forms.RichTextBox
+    Friend WithEvents tlpScanChannels As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkScanLstEn20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScanLstEn10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScanLstEn19 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScanLstEn9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScanLstEn18 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkScanLstEn8 As System.Windows.Forms.CheckBox
+End Class

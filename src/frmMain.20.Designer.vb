@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents EditAnalogTone2UOM As System.Windows.Forms.Label
+    Public WithEvents lblEditAnalogTone1UOM As System.Windows.Forms.Label
+    Friend WithEvents rtbEditAnalogToneDur2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEditAnalogToneDur1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEditAnalogTone1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEditAnalogTone2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents tlpCust2Tone As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents rtbCntlDTMFselcallCode As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCntlDTMFselcallCode As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblP1AnalogControlType10 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType9 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType8 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType7 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType6 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType5 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType4 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType3 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType2 As System.Windows.Forms.Label
+    Friend WithEvents lblP1AnalogControlType1 As System.Windows.Forms.Label
+    Friend WithEvents pnP1AnalogControlsList As System.Windows.Forms.Panel
+    Friend WithEvents cmdP1AnalogControlsListOK As System.Windows.Forms.Button
+    Friend WithEvents chkP1AnalogControlName10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkP1AnalogControlName1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlPagingDecode As System.Windows.Forms.Panel
+    Friend WithEvents pnlPagingOpt As System.Windows.Forms.Panel
+    Public WithEvents chkSQ_Chan_SelPagDec As System.Windows.Forms.CheckBox
+    Public WithEvents chkRingTonePagDec As System.Windows.Forms.CheckBox
+    Public WithEvents chkAllCallPagDec As System.Windows.Forms.CheckBox
+    Public WithEvents chkGroupCallPagDec As System.Windows.Forms.CheckBox
+    Public WithEvents ChkDecod_w_SubtonePagDec As System.Windows.Forms.CheckBox
+    Public WithEvents chkTranspondPagDec As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlDTMFDecode1 As System.Windows.Forms.Panel
+    Friend WithEvents lblSelcallDecode2PagDec As System.Windows.Forms.Label
+    Friend WithEvents lblDTMFDecode2PagDec As System.Windows.Forms.Label
+    Friend WithEvents pnlDTMFDecode2 As System.Windows.Forms.Panel
+    Friend WithEvents lblAllCall2 As System.Windows.Forms.Label
+    Friend WithEvents lblGrpCall2 As System.Windows.Forms.Label
+    Friend WithEvents lblUnitCall2 As System.Windows.Forms.Label
+    Friend WithEvents pnl2ToneDecode1 As System.Windows.Forms.Panel
+    Friend WithEvents lbl2ToneDecode2 As System.Windows.Forms.Label
+    Friend WithEvents pnl2ToneDecode2 As System.Windows.Forms.Panel
+    Friend WithEvents rtbDecodeAllCallDur As System.Windows.Forms.RichTextBox
+End Class
