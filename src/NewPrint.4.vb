@@ -304,7 +304,7 @@ Partial Module NewPrint
             Else
                 ' Values below the top of the scale are rounded to two places, e.g. 50 / 32 =
                 ' 1.5625 shows as 1.56.
-                TempDecimal = Math.Round(CStr(ScanInfo.ResDel / 32), 2)
+                TempDecimal = Math.Round(CDbl(ScanInfo.ResDel / 32), 2)
                 s1 = TempDecimal.ToString
             End If
             ' The unit text from the window follows the value directly. The pair is padded to 50
@@ -315,7 +315,7 @@ Partial Module NewPrint
             If S2 >= "7.96" Then
                 S2 = "8"
             Else
-                TempDecimal = Math.Round(CStr(ScanInfo.ResDelAftTx / 32), 2)
+                TempDecimal = Math.Round(CDbl(ScanInfo.ResDelAftTx / 32), 2)
                 S2 = TempDecimal.ToString
             End If
             S2 = frmMain.lblResDelAftTx.Text & Space(32 - Len(frmMain.lblResDelAftTx.Text)) & S2 & frmMain.lblResDelAftTxUOM.Text
@@ -339,7 +339,7 @@ Partial Module NewPrint
                 ' This uses the same 1/32 scaling, string test and two-place rounding as the
                 ' resume delays.
                 s1 = TempFlts.ToString : If (s1 >= "7.96") Then : s1 = "8" : Else
-                    TempDecimal = Math.Round(CStr(ScanInfo.PrioScanLookTime / 32), 2) : s1 = TempDecimal.ToString
+                    TempDecimal = Math.Round(CDbl(ScanInfo.PrioScanLookTime / 32), 2) : s1 = TempDecimal.ToString
                 End If
                 s1 = frmMain.lblScanLook.Text & Space(32 - Len(frmMain.lblScanLook.Text)) & s1 & frmMain.lblScanLookUOM.Text
                 S2 = frmMain.chkPriorityBeeps.Text & Space(32 - Len(frmMain.chkPriorityBeeps.Text)) & IIf(ScanInfo.PrioBeeps = True, "Yes", "No")

@@ -71,7 +71,7 @@ Partial Public Class frmMain
     If result >= "7.96" Then
       rtbScanResDel.Text = "8"
     Else
-      rtbScanResDel.Text = (Math.Round(CStr(RadioData.ScanInfo.ResDel / 32.0!), 2)).ToString
+      rtbScanResDel.Text = (Math.Round(CDbl(RadioData.ScanInfo.ResDel / 32.0!), 2)).ToString
     End If
     rtbScanResDel.SelectionAlignment = HorizontalAlignment.Center
 
@@ -80,7 +80,7 @@ Partial Public Class frmMain
     If result >= "7.96" Then
       rtbScan_2.Text = "8"
     Else
-      rtbScan_2.Text = (Math.Round(CStr(RadioData.ScanInfo.PrioScanLookTime / 32.0!), 2)).ToString
+      rtbScan_2.Text = (Math.Round(CDbl(RadioData.ScanInfo.PrioScanLookTime / 32.0!), 2)).ToString
     End If
     rtbScan_2.SelectionAlignment = HorizontalAlignment.Center
 
@@ -88,7 +88,7 @@ Partial Public Class frmMain
     If result >= "7.96" Then
       rtbResDelAftTx.Text = "8.00"
     Else
-      rtbResDelAftTx.Text = (Math.Round(CStr(RadioData.ScanInfo.ResDelAftTx / 32.0!), 2)).ToString
+      rtbResDelAftTx.Text = (Math.Round(CDbl(RadioData.ScanInfo.ResDelAftTx / 32.0!), 2)).ToString
     End If
     rtbResDelAftTx.SelectionAlignment = HorizontalAlignment.Center
 
