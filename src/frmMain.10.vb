@@ -512,12 +512,11 @@ Partial Public Class frmMain
         chkWXScan.CheckState = CInt(IIf(Types.RadioData.UserPrefs.WXSCAN, 1, 0))
         chkWxChan.CheckState = CInt(IIf(Types.RadioData.UserPrefs.WCHANENB, 1, 0))
         chkWxAlert.CheckState = CInt(IIf(Types.RadioData.UserPrefs.WALERTB, 1, 0))
-        ' A stored channel of 0 selects list index 7. Any other value is used directly as the
-        ' index.
+        ' A stored channel of 0 selects list index 7 ("none"); channel n selects index n - 1.
         If Types.RadioData.UserPrefs.WXCHAN = 0 Then
             cmbWxFreq.SelectedIndex = 7
         Else
-            cmbWxFreq.SelectedIndex = CInt(Types.RadioData.UserPrefs.WXCHAN)
+            cmbWxFreq.SelectedIndex = CInt(Types.RadioData.UserPrefs.WXCHAN) - 1
         End If
     End Sub
 

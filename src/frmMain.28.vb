@@ -163,12 +163,11 @@ Partial Public Class frmMain
         RadioData.UserPrefs.WCHANENB = IIf(chkWxChan.CheckState = CheckState.Checked, True, False)
         RadioData.UserPrefs.WALERTB = IIf(chkWxAlert.CheckState = CheckState.Checked, True, False)
 
-        ' Index 8 stores channel 0, the same value as index 0. A read-back of 0 cannot tell which
-        ' of the two was picked.
-        If cmbWxFreq.SelectedIndex = 8 Then
+        ' Item 7 ("none") stores channel 0; items 0 to 6 store channels 1 to 7.
+        If cmbWxFreq.SelectedIndex = 7 Then
             RadioData.UserPrefs.WXCHAN = 0
         Else
-            RadioData.UserPrefs.WXCHAN = cmbWxFreq.SelectedIndex
+            RadioData.UserPrefs.WXCHAN = cmbWxFreq.SelectedIndex + 1
         End If
 
     End Sub
