@@ -345,6 +345,7 @@ Partial Public Class frmMain
             If (sender.tag <> "") Then
                 If CompareMinMaxRTB(sender) Then
                     OldValue = sender.text
+                    If sender Is rtbLeadDelay Then IDCodeTable.IDDelay = IIf(Val(sender.Text) > 7960, 255, Val(sender.Text) * 32 / 1000)
                 Else
                     sender.text = OldValue
                 End If
