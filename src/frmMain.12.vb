@@ -463,6 +463,8 @@ Partial Public Class frmMain
                 freq_table_init(globals.Selcall_PZVEI)
                 RadioData.IDCodeTable.IDCODE = globals.Selcall_PZVEI
         End Select
+        ' A copy, so that tone edits and file loads do not change the standard tables themselves.
+        RadioData.IDCodeTable.IDCODE = RadioData.IDCodeTable.IDCODE.Clone()
         ' This runs for every index, including 0 (OFF), which leaves the tone boxes unchanged. Val
         ' reads only the leading number, so "70ms" gives 70 and an empty box gives 0. CInt then
         ' rounds halves to even.
