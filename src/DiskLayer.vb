@@ -101,11 +101,11 @@ ErrorHandler:
         filenum = FreeFile()
         FileOpen(filenum, path, OpenMode.Binary, OpenAccess.Read)
 
-        ' FileGet into a string reads as many characters as the string holds, so only the first 5
-        ' are read here.
-        Fld_Val = Space(5)
+        ' FileGet into a string reads as many characters as the string holds, so the first 9 are
+        ' read here.
+        Fld_Val = Space(9)
         FileGet(filenum, Fld_Val)
-        If Fld_Val = "RRCP5" Or Fld_Val = "LANRERO_1" Then
+        If Left(Fld_Val, 5) = "RRCP5" Or Fld_Val = "LANRERO_1" Then
 
 
             'Old or New File
