@@ -5,7 +5,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainFormOpensWithModelListAndNoConnection()
-        Dim Form As frmMain = My.MyProject.Forms.frmMain
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
         Form.Show()
         Application.DoEvents()
         Assert.Equal("Dis-Connected", Form.lblComStatus.Text)
