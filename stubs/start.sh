@@ -23,7 +23,7 @@ fi
 
 cd run
 if [ -f ../stubs/Radio/bin/Debug/net48/Radio.exe ]; then
-    mono ../stubs/Radio/bin/Debug/net48/Radio.exe &
+    mono ../stubs/Radio/bin/Debug/net48/Radio.exe ../src/bin/Debug/net48 &
     PIDS="$! $PIDS"
 fi
 mono ../src/bin/Debug/net48/LANRADOR.exe "$@"
