@@ -43,11 +43,3 @@ Partial Module Comm
     Public Sub ResetStatusBar()
     End Sub
 End Module
-
-'--- forms (issue 6): owner "forms"
-Public Class frmPersonality
-    Inherits System.Windows.Forms.Form
-End Class
-Public Class frmReadOnlyHidden
-    Inherits System.Windows.Forms.Form
-End Class
