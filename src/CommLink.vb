@@ -168,13 +168,10 @@ Partial Module Comm
     '--- user must give it (or BD_PW); the last one given is kept in LastPW.
     '---------------------------------------------------------------------------------------
     Public Function CheckPassword() As Boolean
-        Dim PW As String = ""
+        Dim PW As String
         Dim Entered As String
         If Not ListenForAllData() Then Return False
-        For i As Integer = EE_Password To EE_Password + 7
-            PW = PW & ChrW(inbuf(i))
-        Next
-        PW = Trim(Replace(PW, Chr(0), " "))
+        PW = Trim(ImgGetText(inbuf, EE_Password, 8))
         PWPPassed = (PW = "" Or PW = LastPW)
         If Not PWPPassed Then
             Entered = InputBox("This radio is password protected. Enter the password:", "Password")
