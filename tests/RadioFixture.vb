@@ -1,0 +1,53 @@
+'---------------------------------------------------------------------------------------
+'--- Test fixture: starts the radio stand-in (stubs/Radio) in a new run directory and makes
+'--- that the current directory, so that the program's port COM7 is the stand-in's cable.
+'--- Dialogs the program opens meanwhile (message boxes, the password prompt) are answered
+'--- from Answers: a message box is closed, an input box gets the next answer; their titles
+'--- are kept in Seen.
+'---------------------------------------------------------------------------------------
+Public Class RadioFixture
+    Implements IDisposable
+
+    Public RunDir As String = Path.Combine(Path.GetTempPath(), "lanrador-radio-" & Guid.NewGuid().ToString("N"))
+    Public Answers As New Queue(Of String)
+    Public Seen As New List(Of String)
+    Private Radio As Process
+    Private OldDir As String = Environment.CurrentDirectory
+    Private WithEvents DialogTimer As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        Dim Bin As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
+        Dim Exe As String = Path.GetFullPath(Path.Combine(Bin, "..", "..", "..", "..", "stubs", "Radio", "bin", "Debug", "net48", "Radio.exe"))
+        Directory.CreateDirectory(RunDir)
+        Radio = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ """ & Bin & """") With {.WorkingDirectory = RunDir, .UseShellExecute = False, .RedirectStandardOutput = True})
+        Do Until File.Exists(Path.Combine(RunDir, "usb-devices.txt")) Or Radio.HasExited
+            Threading.Thread.Sleep(50)
+        Loop
+        Environment.CurrentDirectory = RunDir
+        CurrComPort = 7
+        DialogTimer.Start()
+    End Sub
+
+    Private Sub DialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DialogTimer.Tick
+        For Each f As Form In Application.OpenForms
+            If Not TypeOf f Is frmMain And f.Visible Then
+                Seen.Add(f.Text)
+                For Each t As TextBox In f.Controls.OfType(Of TextBox)()
+                    t.Text = Answers.Dequeue()
+                Next
+                If f.AcceptButton Is Nothing Then f.Close() Else f.AcceptButton.PerformClick()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DialogTimer.Stop()
+        My.MyProject.Forms.frmMain.SerialPort1.Close()
+        Process.Start("kill", CStr(Radio.Id)).WaitForExit()
+        Radio.WaitForExit()
+        Environment.CurrentDirectory = OldDir
+        Directory.Delete(RunDir, True)
+    End Sub
+
+End Class
