@@ -14,9 +14,19 @@ Public Class CommTests
         Assert.Equal("OK", Right(Comm.Echo, 2))
     End Sub
 
+    '--- waits up to 10 s for the connection label to read Text
+    Private Function LabelBecomes(ByVal Form As frmMain, ByVal Text As String) As Boolean
+        Dim Start As Date = Now
+        Do Until Form.lblComStatus.Text = Text Or (Now - Start).TotalSeconds > 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return Form.lblComStatus.Text = Text
+    End Function
+
     <Fact>
     Public Sub ReadFillsTheFormFromTheRadiosMemory()
-        Dim Form As frmMain = My.MyProject.Forms.frmMain
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
         Using Radio As New RadioFixture
             Form.Show()
             LastPW = ""
@@ -30,7 +40,7 @@ Public Class CommTests
 
     <Fact>
     Public Sub ProgramWritesTheEditedDataSoASecondReadShowsIt()
-        Dim Form As frmMain = My.MyProject.Forms.frmMain
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
         Using Radio As New RadioFixture
             Form.Show()
             LastPW = ""
@@ -46,7 +56,7 @@ Public Class CommTests
 
     <Fact>
     Public Sub RadioWithPasswordRefusesAWrongOneAndAcceptsItsOwn()
-        Dim Form As frmMain = My.MyProject.Forms.frmMain
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
         Using Radio As New RadioFixture
             Form.Show()
             LastPW = ""
@@ -57,6 +67,19 @@ Public Class CommTests
             Assert.True(Form.ReadRadio())
             Assert.Equal({"Password", "Password"}, Radio.Seen)
             Assert.Equal("4321", LastPW)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LostPortIsNoticedAndFoundAgainInBootMode()
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
+        Using Radio As New RadioFixture
+            Form.Show()
+            Assert.True(LabelBecomes(Form, "Connected"))
+            TuningComm.SendCommandToRadio("*04", 1, Comm.Echo)
+            Assert.Equal("Dis-Connected", Form.lblComStatus.Text)
+            Assert.True(LabelBecomes(Form, "Connected"))
+            Assert.True(Flashing_Firmware.PingBoot())
         End Using
     End Sub
 

@@ -43,10 +43,11 @@ Public Class RadioFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         DialogTimer.Stop()
-        My.MyProject.Forms.frmMain.SerialPort1.Close()
+        Global.LANRADOR.My.MyProject.Forms.frmMain.SerialPort1.Close()
         Process.Start("kill", CStr(Radio.Id)).WaitForExit()
         Radio.WaitForExit()
         Environment.CurrentDirectory = OldDir
+        Global.LANRADOR.My.MyProject.Forms.frmMain.FindPorts()   'the program notices the cable is gone
         Directory.Delete(RunDir, True)
     End Sub
 
