@@ -336,7 +336,7 @@ Module Radio
         For i As Integer = 0 To 3071
             Sum += DmrPage(i + 4)
         Next
-        Array.Copy(DmrPage, 4, FlashDmr, a \ 2 * 3, 3072)
+        Array.Copy(DmrPage, 4, FlashDmr, (a \ 2) * 3, 3072)
         File.WriteAllBytes("flash-dmr.bin", FlashDmr)
         Dim Reply(194) As Byte
         For i As Integer = 0 To 192
