@@ -181,6 +181,7 @@ Partial Module Comm
         Return PWPPassed
     End Function
 
+    '--- The day the radio's EEDLFW (date of the last firmware download) counts from
     Public Function FrmtBasedate() As String
         Return "2000-01-01"
     End Function
