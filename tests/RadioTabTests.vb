@@ -4,6 +4,7 @@
 '--- read back from a saved file (readData, InBuftoRadioData, LoadMainFormData)
 '---------------------------------------------------------------------------------------
 Public Class RadioTabTests
+    Implements IDisposable
 
     '--- the default instance the program's modules use
     Private Shared ReadOnly Property Frm As frmMain
@@ -12,13 +13,46 @@ Public Class RadioTabTests
         End Get
     End Property
 
-    '--- loads a model's default file the way choosing it in the model list does
-    Private Shared Sub LoadModel(ByVal Model As String)
+    '--- every message box shown is closed and its title kept; none may be left unasked for
+    Private ReadOnly Boxes As New List(Of String)
+    Private ReadOnly Watch As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        AddHandler Watch.Tick, Sub()
+                                   For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                       If F IsNot Frm And F.Visible Then
+                                           Boxes.Add(F.Text)
+                                           F.Close()
+                                       End If
+                                   Next
+                               End Sub
+        Watch.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Stop()
+        Watch.Dispose()
+        Assert.Empty(Boxes)
+    End Sub
+
+    '--- runs Act; returns the titles of the message boxes it showed
+    Private Function Shown(ByVal Act As Action) As String
+        Boxes.Clear()
+        Act()
+        Shown = String.Join("|", Boxes)
+        Boxes.Clear()
+    End Function
+
+    '--- chooses a model in the model list, which loads its default file from beside the program
+    Private Shared Sub LoadModel(ByVal Model As Short)
         Frm.Show()
-        Assert.True(DiskLayer.readData(RadioData, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Model & "_default.rdf")))
-        Comm.InBuftoRadioData(Comm.inbuf)
-        Assert.True(Frm.LoadMainFormData())
+        Dim Name As String = RTrim(CStr(RadioList(Model).DefNamePref)) & "_default.rdf"
+        If Not File.Exists(Path.Combine(Application.StartupPath, Name)) Then
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Name), Path.Combine(Application.StartupPath, Name))
+        End If
+        Frm.cmbType.SelectedIndex = RadioList(Model).DropDownPos
         Application.DoEvents()
+        Assert.Equal(RTrim(CStr(RadioList(Model).DefNamePref)), ModelName)
     End Sub
 
     '--- File > Save without its dialog: the image the file gets
@@ -27,15 +61,18 @@ Public Class RadioTabTests
         Return CType(Comm.outBuf.Clone(), Byte())
     End Function
 
-    '--- writes the file, opens it again and fills the form from it
+    '--- File > Save to a file, then File > Open of it, past their dialogs
     Private Shared Sub Reopen()
         Dim FileName As String = Path.Combine(Path.GetTempPath(), "radiotab-test.rdf")
         SaveImage()
         Assert.True(DiskLayer.writeData(RadioData, FileName))
         RadioData.Initialize()
+        Reading = True
         Assert.True(DiskLayer.readData(RadioData, FileName))
-        Comm.InBuftoRadioData(Comm.inbuf)
+        Assert.True(Comm.InBuftoRadioData(Comm.inbuf))
         Assert.True(Frm.LoadMainFormData())
+        Frm.EnableMenus("mfileOpen")
+        Reading = False
         Application.DoEvents()
     End Sub
 
@@ -53,46 +90,27 @@ Public Class RadioTabTests
     End Function
 
     '--- a user's click, text entry and row choice, raised through the controls' own events
-    Private Shared Sub Raise(ByVal Ctl As Control, ByVal OnName As String)
-        Ctl.GetType().GetMethod(OnName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Ctl, {EventArgs.Empty})
+    Private Shared Sub Raise(ByVal Ctl As Control, ByVal OnName As String, ByVal Args As EventArgs)
+        Ctl.GetType().GetMethod(OnName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {Args.GetType()}, Nothing).Invoke(Ctl, {Args})
     End Sub
     Private Shared Sub Click(ByVal Ctl As Control)
-        Raise(Ctl, "OnClick")
+        Raise(Ctl, "OnClick", EventArgs.Empty)
     End Sub
     Private Shared Sub Type(ByVal Box As RichTextBox, ByVal Text As String)
-        Raise(Box, "OnEnter")
+        Raise(Box, "OnEnter", EventArgs.Empty)
         Box.Text = Text
-        Raise(Box, "OnLeave")
+        Raise(Box, "OnLeave", EventArgs.Empty)
     End Sub
     Private Shared Sub TypeEnter(ByVal Box As RichTextBox, ByVal Text As String)
-        Raise(Box, "OnEnter")
+        Raise(Box, "OnEnter", EventArgs.Empty)
         Box.Text = Text
-        Box.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
-        Box.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
+        Raise(Box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Raise(Box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
     Private Shared Sub PickRow(ByVal Grid As DataGridView, ByVal Row As Integer)
         Grid.CurrentCell = Grid.Rows(Row).Cells(0)
         Click(Grid)
     End Sub
-
-    '--- runs Act and closes the message box it shows; returns the box's title ("" if none)
-    Private Shared Function AnswerMsgBox(ByVal Act As Action) As String
-        Dim Title As String = ""
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If F IsNot Frm And F.Visible Then
-                                       Title = F.Text
-                                       F.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Act()
-        T.Stop()
-        T.Dispose()
-        Return Title
-    End Function
 
     Private Shared Sub ShowPage(ByVal Index As Integer, ByVal Page As Panel)
         Frm.TabControl_Main.SelectedTab = Frm.tpRadio
@@ -105,7 +123,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub RadioIdentificationIsSavedAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         ShowPage(0, Frm.pnlRadioConfig)
         Dim Before() As Byte = SaveImage()
 
@@ -132,7 +150,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub RadioOperationIsSavedAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         ShowPage(1, Frm.pnlRadioOperation)
         Dim Before() As Byte = SaveImage()
         Dim AlwaysOn As Boolean = Not Frm.chkAlwaysOn.Checked
@@ -178,7 +196,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub P2ButtonFunctionsAreSavedAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         ShowPage(2, Frm.pnlP2Button)
         For Each Box As CheckBox In {Frm.chkP2Scan, Frm.chkP2Monitor, Frm.chkP2SendCallTone, Frm.chkP2LastChCall, Frm.chkP2Weather, Frm.chkDecodeReset,
                                      Frm.chkP2_DMR_Contact_1, Frm.chkP2_DMR_Contact_2, Frm.chkP2_Analog_Control_1, Frm.chkP2_Analog_Control_2}
@@ -214,7 +232,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub SelcallTableIsSavedAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         ShowPage(3, Frm.pnlSelcall)
         Dim Standard5 As String = (Selcall_ZVEI_1(5) / 10).ToString
 
@@ -241,7 +259,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub DoorComIsSavedAndReopenedOnRModels()
-        LoadModel("R-177DMR")
+        LoadModel(R177DMR)
         ShowPage(4, Frm.pnlDoorCom)
         Dim Before() As Byte = SaveImage()
         Dim Lock As Boolean = Not Frm.chkManagerLO.Checked
@@ -269,7 +287,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub WeatherIsSavedAndReopenedOnVhfModels()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         ShowPage(4, Frm.pnlWeather)
         Dim Before() As Byte = SaveImage()
         Dim Scan As Boolean = Not Frm.chkWXScan.Checked
@@ -298,7 +316,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub DmrContactIsCheckedSavedCancelledAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpDMRContacts
         PickRow(Frm.dgvDMRContacts, 4)
         Dim OldType As Byte = RadioData.UserPrefs.Contact_ListType(4)
@@ -307,14 +325,16 @@ Public Class RadioTabTests
         Type(Frm.rtbContactName, "FIRE")
         Frm.cmbCont_CallType.SelectedIndex = 1
         Frm.rtbContCode.Text = "0"
-        Assert.Equal("Contact Code Error!", AnswerMsgBox(Sub() Frm.cmdDMRContactSave.PerformClick()))
+        Assert.Equal("Contact Code Error!", Shown(Sub() Frm.cmdDMRContactSave.PerformClick()))
         Assert.Equal(OldType, RadioData.UserPrefs.Contact_ListType(4))
 
         Type(Frm.rtbContCode, "4321")
         Frm.cmdDMRContactSave.PerformClick()
         Assert.Equal("FIRE", Frm.dgvDMRContacts.Rows(4).Cells(0).Value)
 
-        ' Cancel puts the saved contact back into the editor
+        ' Save goes back to the first row; Cancel puts the saved contact back into the editor
+        Assert.Equal(0, Frm.dgvDMRContacts.CurrentCell.RowIndex)
+        PickRow(Frm.dgvDMRContacts, 4)
         Type(Frm.rtbContactName, "XX")
         Frm.cmbCont_CallType.SelectedIndex = 2
         Frm.cmdDMRContactCancel.PerformClick()
@@ -343,7 +363,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub AnalogContactIsCheckedSavedCancelledAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpAnalogContacts
 
         ' a DTMF control
@@ -359,7 +379,7 @@ Public Class RadioTabTests
         Type(Frm.rtbEditAnalogCntlName, "SIREN")
         Frm.cmbEditAnalogCntlType.SelectedIndex = 2
         Type(Frm.rtbEditAnalogTone1, "1000")
-        Assert.Equal("Out of Range!", AnswerMsgBox(Sub() Type(Frm.rtbEditAnalogTone1, "2000")))
+        Assert.Equal("Out of Range!", Shown(Sub() Type(Frm.rtbEditAnalogTone1, "2000")))
         Assert.Equal("1000", Frm.rtbEditAnalogTone1.Text)
         Type(Frm.rtbEditAnalogTone2, "1500")
         Type(Frm.rtbEditAnalogToneDur1, "1")
@@ -367,7 +387,9 @@ Public Class RadioTabTests
         Type(Frm.rtblEditAnalogCntlTStartDly, "1000")
         Frm.cmdAnalogControlsSave.PerformClick()
 
-        ' Cancel puts the saved control back into the editor
+        ' Save goes back to the first row; Cancel puts the saved control back into the editor
+        Assert.Equal(0, Frm.dgvAnalogControl.CurrentCell.RowIndex)
+        PickRow(Frm.dgvAnalogControl, 3)
         Type(Frm.rtbEditAnalogCntlName, "XX")
         Frm.cmbEditAnalogCntlType.SelectedIndex = 4
         Frm.cmdAnalogControlsCancel.PerformClick()
@@ -379,7 +401,8 @@ Public Class RadioTabTests
         Assert.Equal("GATE", Ascii(After, Rec, 8))
         Assert.Equal(4, After(Rec + EE_Off_ControlEnType))
         Assert.Equal(16, After(Rec + EE_Off_ControlEnStDelay))
-        Assert.Equal("12A#", Ascii(After, Rec + EE_Off_CntlDTMFselcallCode, 6))
+        ' digit count, then one nibble per digit of "0123456789ABCD*#"
+        Assert.Equal({&H41, &H2A, &HF0}, {After(Rec + 10), After(Rec + 11), After(Rec + 12)})
         Rec = EE_ControlName + 16 * 3
         Assert.Equal("SIREN", Ascii(After, Rec, 8))
         Assert.Equal(2, After(Rec + EE_Off_ControlEnType))
@@ -406,7 +429,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub ScanIsSavedAndReopened()
-        LoadModel("LANRERO-177DMR")
+        LoadModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpScan
         For Each Box As CheckBox In {Frm.chkScanLstEn1, Frm.chkScanLstEn2, Frm.chkScanLstEn3, Frm.chkScanLstEn17}
             If Box.Checked Then Click(Box)
@@ -421,7 +444,7 @@ Public Class RadioTabTests
         Frm.cmbPrioirityChannel.SelectedIndex = 3
         If Not Frm.chkPTTJump.Checked Then Click(Frm.chkPTTJump)
         TypeEnter(Frm.rtbScanResDel, "2")
-        TypeEnter(Frm.rtbScan_2, "0.5")
+        TypeEnter(Frm.rtbScan_2, "1.5")
         TypeEnter(Frm.rtbResDelAftTx, "3")
 
         Dim After() As Byte = SaveImage()
@@ -430,7 +453,7 @@ Public Class RadioTabTests
         Assert.Equal(&H10005, List And &H10007)
         Assert.Equal(3, After(EE_Scan_PriorityChan))
         Assert.Equal(64, After(EE_Scan_ResDel))
-        Assert.Equal(16, After(EE_Scan_PrioScanLookTime))
+        Assert.Equal(48, After(EE_Scan_PrioScanLookTime))
         Assert.Equal(96, After(EE_Scan_ResDelAftTx))
 
         Reopen()
@@ -440,7 +463,7 @@ Public Class RadioTabTests
         Assert.True(Frm.chkPriority.Checked And Frm.chkPTTJump.Checked)
         Assert.Equal(3, Frm.cmbPrioirityChannel.SelectedIndex)
         Assert.Equal("2", Frm.rtbScanResDel.Text)
-        Assert.Equal("0.5", Frm.rtbScan_2.Text)
+        Assert.Equal("1.5", Frm.rtbScan_2.Text)
         Assert.Equal("3", Frm.rtbResDelAftTx.Text)
     End Sub
 
