@@ -151,9 +151,9 @@ Module Globals
     ''' must be sized before the record is written.
     ''' </summary>
     Public Structure Radio2DataType
-        <VBFixedString(10), MarshalAs(UnmanagedType.ByValArray, SizeConst:=10)> Dim FileID As String
+        <VBFixedString(10), MarshalAs(UnmanagedType.ByValTStr, SizeConst:=10)> Dim FileID As String
         Dim RadioType As Byte
-        <VBFixedString(25), MarshalAs(UnmanagedType.ByValArray, SizeConst:=25)> Dim ModelName As String
+        <VBFixedString(25), MarshalAs(UnmanagedType.ByValTStr, SizeConst:=25)> Dim ModelName As String
         Dim fwrev As Single
         <VBFixedArray(12)> Dim Future() As Byte
         Dim BufLen As Short

@@ -6,17 +6,17 @@ Public Class DataModelTests
 
     Private Shared ReadOnly Models() As Short = {LANRERO177DMR, LANRERO477DMR, R177DMR, R477DMR, NRB177DMR, NRB477DMR}
 
-    '--- the program's form, with the model defaults beside the running executable
+    '--- the program's form, with the model defaults copied beside the running executable
+    '--- (the test runner), where Init_Channels looks for them
     Private Shared Function MainForm() As frmMain
         Dim Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
         Form.Show()
         Application.DoEvents()
         Dim m As Short
         For Each m In Models
-            Dim f As String = DefaultName(m)
-            If Not File.Exists(Path.Combine(Application.StartupPath, f)) Then
-                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), Path.Combine(Application.StartupPath, f))
-            End If
+            Dim Shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DefaultName(m))
+            Dim Beside As String = Path.Combine(Application.StartupPath, DefaultName(m))
+            If File.Exists(Shipped) And Shipped <> Beside Then File.Copy(Shipped, Beside, True)
         Next
         Return Form
     End Function
@@ -35,11 +35,11 @@ Public Class DataModelTests
     '--- (set LANRADOR_MAKE_DEFAULTS to a folder to write them there instead)
     <Fact>
     Public Sub DefaultsAreTheProgramsOwnOutput()
-        MainForm()
+        Dim Form As frmMain = MainForm()
         Dim m As Short
         For Each m In Models
             SearchResult = m
-            frmMain.ModelProperties()
+            Form.ModelProperties()
             ModelName = RTrim(CStr(RadioList(m).DefNamePref))
             fwrev = RadioList(m).fwrev
             RadioData.Initialize()
