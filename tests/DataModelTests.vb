@@ -12,6 +12,8 @@ Public Class DataModelTests
         Dim Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
         Form.Show()
         Application.DoEvents()
+        Form.pnlType.Enabled = True         ' the model list as at start (a radio read locks it)
+        Reading = False
         Dim m As Short
         For Each m In Models
             Dim Shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DefaultName(m))
@@ -44,6 +46,7 @@ Public Class DataModelTests
             fwrev = RadioList(m).fwrev
             RadioData.Initialize()
             Comm.inbuf = New Byte(END_OF_DATA) {}
+            Comm.inbuf(EE_EERADMOD) = RadioList(m).ModelInfo      ' the radio's own model byte
             With RadioData.UserPrefs
                 .ChnlLim = 20
                 .EETot = 60
