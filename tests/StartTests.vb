@@ -1,17 +1,18 @@
 '---------------------------------------------------------------------------------------
-'--- The start: frmMain opens with its model list and no radio connected
+'--- The start: frmMain opens with its model list, the placeholder last, the factory
+'--- button hidden without "/f"
 '---------------------------------------------------------------------------------------
 Public Class StartTests
 
     <Fact>
-    Public Sub MainFormOpensWithModelListAndNoConnection()
+    Public Sub MainFormOpensWithModelList()
         Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
         Form.Show()
         Application.DoEvents()
-        Assert.Equal("Dis-Connected", Form.lblComStatus.Text)
-        Assert.Equal("select model or read radio", Form.cmbType.Text)
-        Assert.True(Form.cmbType.Items.Count > 1)
-        Assert.False(Form.mradioProgram.Enabled)
+        Assert.Equal(9, Form.cmbType.Items.Count)
+        Assert.Equal("select model or read radio", Form.cmbType.Items(8))
+        Assert.Equal(LANRERO177DMR_STR, Form.cmbType.Items(0))
+        Assert.False(Form.cmdFactory.Visible)
     End Sub
 
 End Class

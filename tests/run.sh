@@ -14,12 +14,15 @@ if [ -z "$DISPLAY" ]; then
     export DISPLAY=:77
     sleep 1
 fi
-RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# the runner sits beside the program, so Application.StartupPath holds the model defaults
+OUT=tests/bin/Debug/net48
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.* $OUT/
+LOG=$(mktemp)
 set +e
-mono "$RUNNER" tests/bin/Debug/net48/LANRADOR.Tests.dll -parallel none -noshadow | tee /tmp/lanrador-tests.log
+mono $OUT/xunit.console.exe $OUT/LANRADOR.Tests.dll -parallel none -noshadow | tee $LOG
 RC=${PIPESTATUS[0]}
 [ -n "$XVFB" ] && kill $XVFB
-SUMMARY=$(grep -E "Total: [0-9]+" /tmp/lanrador-tests.log | tail -1)
+SUMMARY=$(grep -E "Total: [0-9]+" $LOG | tail -1)
 TOTAL=$(echo "$SUMMARY" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 FAILED=$(echo "$SUMMARY" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
 ERRORS=$(echo "$SUMMARY" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
