@@ -32,6 +32,12 @@ Public Class RadioTabTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Watch.Stop()
         Watch.Dispose()
+        ' the data as at start, for the tests that follow
+        RadioData.UserPrefs = Nothing
+        RadioData.ScanInfo = Nothing
+        RadioData.IDCodeTable = Nothing
+        RadioData.Hidden = Nothing
+        RadioData.Initialize()
         Assert.Empty(Boxes)
     End Sub
 
@@ -46,10 +52,7 @@ Public Class RadioTabTests
     '--- chooses a model in the model list, which loads its default file from beside the program
     Private Shared Sub LoadModel(ByVal Model As Short)
         Frm.Show()
-        Dim Name As String = RTrim(CStr(RadioList(Model).DefNamePref)) & "_default.rdf"
-        If Not File.Exists(Path.Combine(Application.StartupPath, Name)) Then
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Name), Path.Combine(Application.StartupPath, Name))
-        End If
+        Frm.pnlType.Enabled = True          ' the model list as at start (a radio read locks it)
         Frm.cmbType.SelectedIndex = RadioList(Model).DropDownPos
         Application.DoEvents()
         Assert.Equal(RTrim(CStr(RadioList(Model).DefNamePref)), ModelName)
