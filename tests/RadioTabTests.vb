@@ -89,7 +89,7 @@ Public Class RadioTabTests
     End Function
 
     Private Shared Function Ascii(ByVal Image() As Byte, ByVal Address As Integer, ByVal Count As Integer) As String
-        Return System.Text.Encoding.ASCII.GetString(Image, Address, Count).TrimEnd(Chr(0), " "c)
+        Return System.Text.Encoding.ASCII.GetString(Image, Address, Count).Split(Chr(0))(0)
     End Function
 
     '--- a user's click, text entry and row choice, raised through the controls' own events
