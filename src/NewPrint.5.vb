@@ -90,9 +90,9 @@ Partial Module NewPrint
                         If Left(FreqByte, 1) <> "0" Then
                             ' Possibly customer
                             Chan = "Table Frequency" & Space(15 - Len("TX Frequency:")) & "None"
-                            Temp = "TX Frequency:" & Space(15 - Len("TX Frequency:")) & Format$(Val(freqToStr(hex2decimal(FreqByte))), "###.000000") & " MHz"
+                            Temp = "RX Frequency:" & Space(15 - Len("RX Frequency:")) & Format$(Val(freqToStr(hex2decimal(FreqByte))), "###.000000") & " MHz"
                             FreqByte = formattedHex(RadioData.UserPrefs.TXFreq(ChanNum, 0), 2) & formattedHex(RadioData.UserPrefs.TXFreq(ChanNum, 1), 2)
-                            TypeFlag = "RX Frequency:" & Space(15 - Len("RX Frequency:")) & Format$(Val(freqToStr(hex2decimal(FreqByte))), "###.000000") & " MHz"
+                            TypeFlag = "TX Frequency:" & Space(15 - Len("TX Frequency:")) & Format$(Val(freqToStr(hex2decimal(FreqByte))), "###.000000") & " MHz"
 
                             .AppendText(Chan & Space(32 - Len(Chan)) & Temp & Space(32 - Len(Temp)) & TypeFlag & vbCrLf)
                         Else

@@ -30,6 +30,12 @@ Partial Module NewPrint
         ' LineLimit drops a last line that would only partly fit, so it is neither drawn nor
         ' counted and starts the next page instead of being cut off.
         Fmt = New StringFormat(StringFormatFlags.LineLimit)
+        ' Mono's printer Graphics places and sizes text in points, not in the page's hundredths of
+        ' an inch, and would clip the layout rectangle scaled twice: scale the text to the page.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+            Fmt.FormatFlags = Fmt.FormatFlags Or StringFormatFlags.NoClip
+        End If
 
         ' Mid is 1-based, so currentChar + 1 is the first character not yet printed. MeasureString
         ' returns how many characters fit on this page, and that count moves the position forward.

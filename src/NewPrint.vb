@@ -76,6 +76,9 @@ Module NewPrint
         ' unless the dialog returns OK.
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Mono's Print Preview leaves its preview controller on the document, which would
+            ' print to the preview instead of the printer; this is the controller .NET starts with.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             PrintDocument1.Print()
         End If
 
