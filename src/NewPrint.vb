@@ -49,6 +49,9 @@ Module NewPrint
         ' Only showing the preview is guarded; failures in the saves or in Load_PBox above are not
         ' caught here.
         Try
+            ' Mono's preview draws through the document's controller when it is a status-dialog one,
+            ' as a print leaves it, and would send the preview to the printer.
+            PrintDocument1.PrintController = New StandardPrintController
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.Height = 900
             PrintPreviewDialog1.Width = 1100

@@ -2,7 +2,6 @@
 '--- The radio personality and radio ID dialogs, opened by their frmMain handlers on a
 '--- file loaded from disk
 '---------------------------------------------------------------------------------------
-Imports System.Reflection
 
 Public Class FormsTests
 
@@ -32,7 +31,7 @@ Public Class FormsTests
                                CType(Dialog.AcceptButton, Button).PerformClick()
                            End Sub
         T.Start()
-        GetType(frmMain).GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {Nothing, EventArgs.Empty})
+        GetType(frmMain).GetMethod(Handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, {Nothing, EventArgs.Empty})
         Return Texts
     End Function
 
