@@ -118,7 +118,7 @@ Partial Class frmPersonality
         'btnClose
         '
         Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.btnClose.Location = New System.Drawing.Point(142, 140)
+        Me.btnClose.Location = New System.Drawing.Point(202, 140)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(75, 23)
         Me.btnClose.TabIndex = 10
@@ -131,7 +131,7 @@ Partial Class frmPersonality
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnClose
-        Me.ClientSize = New System.Drawing.Size(360, 175)
+        Me.ClientSize = New System.Drawing.Size(480, 175)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.lblBand)
         Me.Controls.Add(Me.lblBand_1)
