@@ -49,6 +49,9 @@ Module NewPrint
         ' Only showing the preview is guarded; failures in the saves or in Load_PBox above are not
         ' caught here.
         Try
+            ' Mono's preview draws through the document's controller when it is a status-dialog one,
+            ' as a print leaves it, and would send the preview to the printer.
+            PrintDocument1.PrintController = New StandardPrintController
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.Height = 900
             PrintPreviewDialog1.Width = 1100
@@ -76,6 +79,9 @@ Module NewPrint
         ' unless the dialog returns OK.
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Mono's Print Preview leaves its preview controller on the document, which would
+            ' print to the preview instead of the printer; this is the controller .NET starts with.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             PrintDocument1.Print()
         End If
 
