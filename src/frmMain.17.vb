@@ -489,6 +489,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    '--- Mono never raises DataReceived, so while the terminal is open this timer raises the same handler
+    Private WithEvents TerminalPoll As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+    Private Sub TerminalPoll_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TerminalPoll.Tick
+        If mradioTerminal.Checked AndAlso SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
+    End Sub
+
     Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          OpenFileSaveAsToolStripMenuItem.Click
 
