@@ -303,7 +303,7 @@ Partial Public Class frmMain
 		
 		If e.Control And e.KeyValue = Keys.Control And e.KeyValue = Keys.Tab And Not _menuEdit_0.Enabled = True Then Exit Sub
 		
-		If e.Control And e.Shift And e.KeyValue = Keys.Tab Then
+		If e.Control And e.Shift And e.KeyCode = Keys.Tab Then
 			' The terminal toggle is ignored while the tune panel is showing.
 			If Not pnlTune.Visible Then
 				mRadio_Click(mradioTerminal, New EventArgs())
@@ -321,14 +321,14 @@ Partial Public Class frmMain
 		End If
 		
 		' These shortcuts need the status label to read exactly "Connected".
-		If lblComStatus.Text = "Connected" And e.Control And e.KeyValue = Keys.U Then
+		If lblComStatus.Text = "Connected" And e.Control And e.KeyCode = Keys.U Then
 			' Repaints the form before the firmware handler runs.
 			Refresh()
 			tsmradioFirmware_Click(sender, New EventArgs())
 			Exit Sub
 		End If
 		
-		If lblComStatus.Text = "Connected" And e.Control And e.KeyValue = Keys.T Then
+		If lblComStatus.Text = "Connected" And e.Control And e.KeyCode = Keys.T Then
 			Refresh()
 			mEdit_Click(tmsTuneRadio, New EventArgs())
 		End If

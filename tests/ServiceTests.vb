@@ -1,0 +1,147 @@
+'---------------------------------------------------------------------------------------
+'--- Service jobs against the radio stand-in: Edit > Tune Radio, the mainboard and DMR board
+'--- firmware upgrades (from the step right after their file dialogs) and the terminal
+'---------------------------------------------------------------------------------------
+Public Class ServiceTests
+
+    Private Shared ReadOnly DataDir As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(ServiceTests).Assembly.Location), "..", "..", "..", "Data"))
+
+    '--- the program's form, shown and connected to the stand-in
+    Private Shared Function ConnectedForm() As frmMain
+        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
+        Form.Show()
+        Assert.True(WaitFor(Function() Form.lblComStatus.Text = "Connected"))
+        Return Form
+    End Function
+
+    '--- lets the form work until Done, at most 10 s
+    Private Shared Function WaitFor(ByVal Done As Func(Of Boolean)) As Boolean
+        Dim Start As Date = Now
+        Do Until Done() Or (Now - Start).TotalSeconds > 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return Done()
+    End Function
+
+    '--- raises a control's event the way a user would (OnScroll, OnKeyDown, OnKeyPress)
+    Private Shared Sub Raise(ByVal Target As Control, ByVal OnEvent As String, ByVal e As EventArgs)
+        Target.GetType().GetMethod(OnEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Target, {e})
+    End Sub
+
+    '--- one slider step to the right, as a click on its arrow
+    Private Shared Sub StepRight(ByVal Bar As HScrollBar)
+        Raise(Bar, "OnScroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, Bar.Value, Bar.Value + 1))
+        Bar.Value += 1
+    End Sub
+
+    Private Shared Function Memory() As Byte()
+        Return File.ReadAllBytes("radio-memory.bin")
+    End Function
+
+    <Fact>
+    Public Sub TuneRadioSavesEachPageAtItsAddressCancelsAndResetsToFactoryTuning()
+        Using Radio As New RadioFixture
+            Dim Form As frmMain = ConnectedForm()
+            LastPW = ""
+            Form.mEdit_Click(Form.tmsTuneRadio, EventArgs.Empty)
+            Assert.True(Form.pnlTune.Visible)
+            '--- page button, Tune, slider, Save, the text box tuned and its address
+            Dim Pages(,) As Object = {
+                {Form.cmdFreq, Form.cmdFreqTune, Form.hsbFreqAdjust, Form.cmdFreqSave, Form.rtbFreqAdj, ALIGNVAL.FREF1},
+                {Form.cmdDev, Form.cmdVoiceTune, Form.hsVoice, Form.cmdVoiceSave, Form.rtbVoiceNB, ALIGNVAL.NVDEV},
+                {Form.cmdDTMF, Form.cmdDTMFTune, Form.hsbDTMFAdjust, Form.cmdDTMFSave, Form.rtbDTMF_NBDev, ALIGNVAL.NDTMFDEV},
+                {Form.cmdPower, Form.cmdPowerTune, Form.hsbPowerAdjust, Form.cmdPowerSave, Form.rtbAnalogPwr, ALIGNVAL.PWR_Analog}}
+            For p As Integer = 0 To 3
+                Pages(p, 0).PerformClick()
+                Pages(p, 1).PerformClick()
+                StepRight(Pages(p, 2))
+                StepRight(Pages(p, 2))
+                Pages(p, 3).PerformClick()
+                Assert.Equal(CByte(Val(Pages(p, 4).Text)), Memory()(Pages(p, 5)))
+                Assert.NotEqual(Memory()(Pages(p, 5) + 32), Memory()(Pages(p, 5)))
+            Next
+            '--- Cancel puts the value back and writes nothing
+            Dim Before() As Byte = Memory()
+            Dim Shown As String = Form.rtbAnalogPwr.Text
+            Form.cmdPowerTune.PerformClick()
+            StepRight(Form.hsbPowerAdjust)
+            Form.cmdPowerCancel.PerformClick()
+            Assert.Equal(Val(Shown), Val(Form.rtbAnalogPwr.Text))
+            Assert.Equal(Before, Memory())
+            '--- Reset to factory tuning writes the factory copies back
+            Form.cmdReset.PerformClick()
+            Assert.Contains("Reset to Factory Alignment", Radio.Seen)
+            For p As Integer = 0 To 3
+                Assert.Equal(Memory()(Pages(p, 5) + 32), Memory()(Pages(p, 5)))
+                Assert.Equal(CByte(Val(Pages(p, 4).Text)), Memory()(Pages(p, 5)))
+            Next
+            Form.cmdExit.PerformClick()
+            Assert.False(Form.pnlTune.Visible)
+            Assert.False(Form.tmsTuneRadio.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainboardUpgradeFlashesTheSrecFileThroughTheBootloader()
+        Using Radio As New RadioFixture
+            Dim Form As frmMain = ConnectedForm()
+            Dim Flash() As Byte
+            Flashing_Firmware.UpgradeFirmware_KL27(Path.Combine(DataDir, "main.srec"))
+            Assert.Equal({"Firmware Update"}, Radio.Seen)
+            Flash = File.ReadAllBytes("flash-main.bin")
+            '--- the file's records up to the CRC-32 trailer of its last 16 bytes
+            For Each Line As String In File.ReadAllLines(Path.Combine(DataDir, "main.srec"))
+                Dim AddrLen As Integer = Val(Mid(Line, 2, 1)) + 1
+                If Line.StartsWith("S2") Or Line.StartsWith("S3") Then
+                    Dim Address As Integer = Convert.ToInt32(Mid(Line, 5, 2 * AddrLen), 16)
+                    For i As Integer = 0 To Convert.ToInt32(Mid(Line, 3, 2), 16) - AddrLen - 2
+                        If Address + i < Flashing_Firmware.LastRecord - 15 Then Assert.Equal(Convert.ToByte(Mid(Line, 5 + 2 * AddrLen + 2 * i, 2), 16), Flash(Address + i))
+                    Next
+                End If
+            Next
+            For a As Integer = &H8000 To Flashing_Firmware.LastRecord
+                Assert.Equal(Flashing_Firmware.Srec_image(a), Flash(a))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DmrBoardUpgradeFlashesTheHexFilePageByPage()
+        Using Radio As New RadioFixture
+            Dim Form As frmMain = ConnectedForm()
+            Dim Flash() As Byte
+            Dim HiAddress As Integer = 0
+            Assert.True(Comm.ListenForModel(0, ModelName, 0, 0))
+            Form.ModelProperties()
+            Flashing_Firmware.UpgradeDsPIC33F(Path.Combine(DataDir, "dmr.hex"))
+            Assert.Equal({"Radio Programming Successful!"}, Radio.Seen)
+            Flash = File.ReadAllBytes("flash-dmr.bin")
+            '--- each 4-byte group of a data record is one instruction of 3 bytes
+            For Each Line As String In File.ReadAllLines(Path.Combine(DataDir, "dmr.hex"))
+                If Mid(Line, 8, 2) = "04" Then HiAddress = Convert.ToInt32(Mid(Line, 10, 4), 16) * 65536
+                If Mid(Line, 8, 2) = "00" And HiAddress < &H1F00000 Then
+                    For i As Integer = 0 To Convert.ToInt32(Mid(Line, 2, 2), 16) - 1
+                        If i Mod 4 < 3 Then Assert.Equal(Convert.ToByte(Mid(Line, 10 + 2 * i, 2), 16), Flash(((HiAddress + Convert.ToInt32(Mid(Line, 4, 4), 16) + i) \ 4) * 3 + i Mod 4))
+                    Next
+                End If
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TerminalShowsWhatTheRadioSendsBack()
+        Using Radio As New RadioFixture
+            Dim Form As frmMain = ConnectedForm()
+            Raise(Form, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.Tab))
+            Assert.True(Form.rtbTerminal.Visible)
+            For Each c As Char In "*01"
+                Raise(Form.rtbTerminal, "OnKeyPress", New KeyPressEventArgs(c))
+            Next
+            Assert.True(WaitFor(Function() Form.rtbTerminal.Text = "**0011" & "50" & Memory()(EE_EERADMOD).ToString("00") & "5001"))
+            Raise(Form, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+            Assert.False(Form.rtbTerminal.Visible)
+        End Using
+    End Sub
+
+End Class
