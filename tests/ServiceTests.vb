@@ -46,20 +46,20 @@ Public Class ServiceTests
             LastPW = ""
             Form.mEdit_Click(Form.tmsTuneRadio, EventArgs.Empty)
             Assert.True(Form.pnlTune.Visible)
-            '--- page button, Tune, slider, Save, the text box tuned and its address
-            Dim Pages(,) As Object = {
-                {Form.cmdFreq, Form.cmdFreqTune, Form.hsbFreqAdjust, Form.cmdFreqSave, Form.rtbFreqAdj, ALIGNVAL.FREF1},
-                {Form.cmdDev, Form.cmdVoiceTune, Form.hsVoice, Form.cmdVoiceSave, Form.rtbVoiceNB, ALIGNVAL.NVDEV},
-                {Form.cmdDTMF, Form.cmdDTMFTune, Form.hsbDTMFAdjust, Form.cmdDTMFSave, Form.rtbDTMF_NBDev, ALIGNVAL.NDTMFDEV},
-                {Form.cmdPower, Form.cmdPowerTune, Form.hsbPowerAdjust, Form.cmdPowerSave, Form.rtbAnalogPwr, ALIGNVAL.PWR_Analog}}
+            '--- per page: its button, Tune, Save, slider, the text box tuned and its address
+            Dim Buttons(,) As Button = {{Form.cmdFreq, Form.cmdFreqTune, Form.cmdFreqSave}, {Form.cmdDev, Form.cmdVoiceTune, Form.cmdVoiceSave},
+                                        {Form.cmdDTMF, Form.cmdDTMFTune, Form.cmdDTMFSave}, {Form.cmdPower, Form.cmdPowerTune, Form.cmdPowerSave}}
+            Dim Bars() As HScrollBar = {Form.hsbFreqAdjust, Form.hsVoice, Form.hsbDTMFAdjust, Form.hsbPowerAdjust}
+            Dim Boxes() As Control = {Form.rtbFreqAdj, Form.rtbVoiceNB, Form.rtbDTMF_NBDev, Form.rtbAnalogPwr}
+            Dim Addresses() As Integer = {ALIGNVAL.FREF1, ALIGNVAL.NVDEV, ALIGNVAL.NDTMFDEV, ALIGNVAL.PWR_Analog}
             For p As Integer = 0 To 3
-                Pages(p, 0).PerformClick()
-                Pages(p, 1).PerformClick()
-                StepRight(Pages(p, 2))
-                StepRight(Pages(p, 2))
-                Pages(p, 3).PerformClick()
-                Assert.Equal(CByte(Val(Pages(p, 4).Text)), Memory()(Pages(p, 5)))
-                Assert.NotEqual(Memory()(Pages(p, 5) + 32), Memory()(Pages(p, 5)))
+                Buttons(p, 0).PerformClick()
+                Buttons(p, 1).PerformClick()
+                StepRight(Bars(p))
+                StepRight(Bars(p))
+                Buttons(p, 2).PerformClick()
+                Assert.Equal(CByte(Val(Boxes(p).Text)), Memory()(Addresses(p)))
+                Assert.NotEqual(Memory()(Addresses(p) + 32), Memory()(Addresses(p)))
             Next
             '--- Cancel puts the value back and writes nothing
             Dim Before() As Byte = Memory()
@@ -73,8 +73,8 @@ Public Class ServiceTests
             Form.cmdReset.PerformClick()
             Assert.Contains("Reset to Factory Alignment", Radio.Seen)
             For p As Integer = 0 To 3
-                Assert.Equal(Memory()(Pages(p, 5) + 32), Memory()(Pages(p, 5)))
-                Assert.Equal(CByte(Val(Pages(p, 4).Text)), Memory()(Pages(p, 5)))
+                Assert.Equal(Memory()(Addresses(p) + 32), Memory()(Addresses(p)))
+                Assert.Equal(CByte(Val(Boxes(p).Text)), Memory()(Addresses(p)))
             Next
             Form.cmdExit.PerformClick()
             Assert.False(Form.pnlTune.Visible)
@@ -85,15 +85,15 @@ Public Class ServiceTests
     <Fact>
     Public Sub MainboardUpgradeFlashesTheSrecFileThroughTheBootloader()
         Using Radio As New RadioFixture
-            Dim Form As frmMain = ConnectedForm()
+            ConnectedForm()
             Dim Flash() As Byte
             Flashing_Firmware.UpgradeFirmware_KL27(Path.Combine(DataDir, "main.srec"))
             Assert.Equal({"Firmware Update"}, Radio.Seen)
             Flash = File.ReadAllBytes("flash-main.bin")
             '--- the file's records up to the CRC-32 trailer of its last 16 bytes
             For Each Line As String In File.ReadAllLines(Path.Combine(DataDir, "main.srec"))
-                Dim AddrLen As Integer = Val(Mid(Line, 2, 1)) + 1
                 If Line.StartsWith("S2") Or Line.StartsWith("S3") Then
+                    Dim AddrLen As Integer = CInt(Mid(Line, 2, 1)) + 1
                     Dim Address As Integer = Convert.ToInt32(Mid(Line, 5, 2 * AddrLen), 16)
                     For i As Integer = 0 To Convert.ToInt32(Mid(Line, 3, 2), 16) - AddrLen - 2
                         If Address + i < Flashing_Firmware.LastRecord - 15 Then Assert.Equal(Convert.ToByte(Mid(Line, 5 + 2 * AddrLen + 2 * i, 2), 16), Flash(Address + i))
