@@ -307,6 +307,7 @@ Partial Public Class frmMain
 			' The terminal toggle is ignored while the tune panel is showing.
 			If Not pnlTune.Visible Then
 				mRadio_Click(mradioTerminal, New EventArgs())
+				e.Handled = True
 			Else
 				Exit Sub
 			End If
@@ -325,12 +326,14 @@ Partial Public Class frmMain
 			' Repaints the form before the firmware handler runs.
 			Refresh()
 			tsmradioFirmware_Click(sender, New EventArgs())
+			e.Handled = True
 			Exit Sub
 		End If
 		
 		If lblComStatus.Text = "Connected" And e.Control And e.KeyCode = Keys.T Then
 			Refresh()
 			mEdit_Click(tmsTuneRadio, New EventArgs())
+			e.Handled = True
 		End If
 	End Sub
 	
