@@ -9,6 +9,7 @@ cd "$LANRADOR_ROOT"
 
 dotnet build -v q src/LANRADOR.vbproj
 for p in stubs/*/*.vbproj; do dotnet build -v q "$p"; done
+bash stubs/printer.sh
 
 PIDS=""
 trap 'for p in $PIDS; do kill $p 2>/dev/null; wait $p 2>/dev/null; done' EXIT
