@@ -371,7 +371,7 @@ Partial Public Class frmMain
             chkDMR_P1Contact_48.Checked = False
         End If
 
-        Active_Form = pnP1AnalogControlsList.Name
+        Active_Form = pnlDMR_TX_ContactList.Name
         ' File, Radio and Edit stay disabled until other code sets them back to True. This handler
         ' never re-enables them.
         _menuFile_0.Enabled = False
