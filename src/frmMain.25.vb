@@ -139,7 +139,7 @@ BAIL:
         pnlDMR_P1Contact_19.Enabled = Boolvisible
         If Boolvisible = True Then chkDMR_P1Contact_19.Checked = IIf((RadioData.UserPrefs.DMR_TX_Contacts(chanselect, 2) And (2 ^ 2)), True, False) Else chkDMR_P1Contact_19.Checked = False
         pnlDMR_P1Contact_20.Enabled = SetDMRContact(19)
-        If pnlDMR_P1Contact_20.Enabled = True Then chkDMR_P1Contact_20.Checked = IIf((RadioData.UserPrefs.DMR_TX_Contacts(chanselect, 2) And (2 ^ 3)), True, False) Else chkDMR_P1Contact_20.Checked = False
+        If SetDMRContact(19) = True Then chkDMR_P1Contact_20.Checked = IIf((RadioData.UserPrefs.DMR_TX_Contacts(chanselect, 2) And (2 ^ 3)), True, False) Else chkDMR_P1Contact_20.Checked = False
         Boolvisible = SetDMRContact(20)
         pnlDMR_P1Contact_21.Enabled = Boolvisible
         If Boolvisible = True Then chkDMR_P1Contact_21.Checked = IIf((RadioData.UserPrefs.DMR_TX_Contacts(chanselect, 2) And (2 ^ 4)), True, False) Else chkDMR_P1Contact_21.Checked = False
