@@ -329,7 +329,7 @@ Partial Public Class frmMain
         If RadioData.UserPrefs.DMR_TX_Prim_Contact(chanselect) = 0 Then
             cmbDMR_TX_Prim_Contact.Text = ""
         Else
-            cmbDMR_TX_Prim_Contact.Text = RadioData.UserPrefs.Contact_ListName(RadioData.UserPrefs.DMR_TX_Prim_Contact(chanselect)) + " " + SetDMRCallType(RadioData.UserPrefs.DMR_TX_Prim_Contact(chanselect))
+            cmbDMR_TX_Prim_Contact.SelectedIndex = RadioData.UserPrefs.DMR_TX_Prim_Contact(chanselect)
         End If
 
         If (RadioData.UserPrefs.DMR_Flag0(chanselect) And 128) = 128 Then
