@@ -223,9 +223,9 @@ Partial Public Class frmMain
             RadioData.UserPrefs.DMR_TX_Prim_Contact(chanselect) = cmbDMR_TX_Prim_Contact.SelectedIndex
 
             ByteArray = RadioData.UserPrefs.DMR_Flag2
-            ' Adds the index to the stored byte instead of replacing it; LoadChanMixed reads back
-            ' only the low nibble (And &HF). A sum past 255 raises an OverflowException.
-            ByteArray(chanselect) += cmbRX_ColorCode.SelectedIndex 'combobox is indexed 0-15 which represent corresponding color codes 0-15
+            ' The index replaces the low nibble, which LoadChanMixed reads back (And &HF); the high
+            ' bits stay.
+            ByteArray(chanselect) = (ByteArray(chanselect) And &HF0) + cmbRX_ColorCode.SelectedIndex 'combobox is indexed 0-15 which represent corresponding color codes 0-15
             RadioData.UserPrefs.DMR_TX_Color_Code(chanselect) = cmbTX_ColorCode.SelectedIndex
 
             ' Flag0 is rebuilt from zero on each save so cleared options drop their bits: 128
