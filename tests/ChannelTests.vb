@@ -1,0 +1,443 @@
+Imports System.Reflection
+'---------------------------------------------------------------------------------------
+'--- The Channel tab: each edit made on the form ends in the saved image at its EE_*
+'--- address (channel record n at EE_ChanStart + 43 * n) and comes back after reopening
+'---------------------------------------------------------------------------------------
+Public Class ChannelTests
+
+    Private Const CHAN_LEN As Integer = 43
+    Private ReadOnly Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
+    Private ReadOnly FileName As String = Path.Combine(Path.GetTempPath(), "channel-tests.rdf")
+
+    '--- calls one of the form's own handlers (most are Private)
+    Private Sub Handler(ByVal Name As String, ByVal Sender As Object, Optional ByVal e As EventArgs = Nothing)
+        Try
+            GetType(frmMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, New Object() {Sender, If(e, EventArgs.Empty)})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    '--- runs Action, answering every message box that opens with Answer; returns their captions
+    Private Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
+        Dim Seen As New List(Of String)
+        Dim T As New Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               Dim Open As New List(Of Form)
+                               For Each F As Form In Application.OpenForms
+                                   If F IsNot Form AndAlso F.Modal Then Open.Add(F)
+                               Next
+                               For Each F As Form In Open
+                                   Seen.Add(F.Text)
+                                   F.DialogResult = Answer
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Action()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Seen
+    End Function
+
+    '--- File > Open of the model's default file, as mfileOpen does it once its dialog gave the name
+    Private Sub OpenDefault(ByVal Model As Short)
+        Form.Show()
+        Application.DoEvents()
+        OpenFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, RTrim(CStr(RadioList(Model).DefNamePref)) & "_default.rdf"))
+    End Sub
+
+    Private Sub OpenFile(ByVal Name As String)
+        Reading = True
+        Assert.True(DiskLayer.readData(RadioData, Name))
+        Assert.True(Comm.InBuftoRadioData(Comm.inbuf))
+        Assert.True(Form.LoadMainFormData())
+        Form.EnableMenus("mfileOpen")
+        Reading = False
+    End Sub
+
+    '--- File > Save as mfileSave does it once its dialog gave the name; returns the saved image
+    Private Function SaveFile() As Byte()
+        Assert.True(Form.SaveChannel())
+        Assert.True(Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId))
+        If File.Exists(FileName) Then File.Delete(FileName)
+        Assert.True(DiskLayer.writeData(RadioData, FileName))
+        Return CType(Comm.outBuf.Clone(), Byte())
+    End Function
+
+    Private Function SaveAndReopen() As Byte()
+        Dim Image() As Byte = SaveFile()
+        OpenFile(FileName)
+        Return Image
+    End Function
+
+    Private Shared Function Addr(ByVal Chan As Integer, ByVal Offset As Integer) As Integer
+        Return EE_ChanStart + CHAN_LEN * Chan + Offset
+    End Function
+
+    '--- a click on a row of the channel grid
+    Private Sub SelectChannel(ByVal Row As Integer)
+        Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(Row).Cells(0)
+        Handler("dgvChSelect_Click", Form.dgvChSelect)
+    End Sub
+
+    '--- the user picks a channel type from the list
+    Private Sub ChangeType(ByVal Index As Integer)
+        Handler("cbChanType_MouseDown", Form.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Form.cbChanType.SelectedIndex = Index
+    End Sub
+
+    '--- the user types Text into a box and presses Enter
+    Private Sub Type(ByVal Box As RichTextBox, ByVal Text As String)
+        Handler("rtb_Enter", Box)
+        Box.Text = Text
+        Handler("rtb_KeyDown", Box, New KeyEventArgs(Keys.Enter))
+        Handler("rtb_KeyPress", Box, New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    '--- DMR contacts as the DMR Contacts tab leaves them: Group 1 and 5, Individual 2 and 20
+    Private Sub SetContacts()
+        With RadioData.UserPrefs
+            .Contact_ListName(0) = "Ops" : .Contact_ListType(0) = 1 : .Contact_ListCode(0) = 10
+            .Contact_ListName(1) = "Bob" : .Contact_ListType(1) = 2 : .Contact_ListCode(1) = 2001
+            .Contact_ListName(4) = "Yard" : .Contact_ListType(4) = 1 : .Contact_ListCode(4) = 100
+            .Contact_ListName(19) = "Ann" : .Contact_ListType(19) = 2 : .Contact_ListCode(19) = 2002
+        End With
+    End Sub
+
+    '--- name, type, custom RX/TX frequency, squelch and the option boxes of a channel
+    <Fact>
+    Public Sub ChannelBasicsAreSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SelectChannel(3)
+                ChangeType(1)
+                Type(Form.rtbChanName, "Gate 4")
+                Type(Form.rtbRxFreq, "446.1")
+                Type(Form.rtbTxFreq, "446.2")
+                Form.cmbAnalogSquelch.SelectedIndex = 5
+                Form.chkTxInhibit.Checked = True
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(3)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(3, 0)
+        Assert.Equal("Gate 4", Text.Encoding.ASCII.GetString(Image, a + EE_Off_ChanName, 6))
+        Assert.Equal(1, CInt(Image(a + EE_Off_TypeFlag)))
+        Assert.Equal(strToFreq("446100000"), Image(a + EE_Off_RX_Freq) * 256 + Image(a + EE_Off_RX_Freq + 1))
+        Assert.Equal(strToFreq("446200000"), Image(a + EE_Off_TX_Freq) * 256 + Image(a + EE_Off_TX_Freq + 1))
+        Assert.Equal(5, Image(a + EE_Off_Squelch) And &HF)
+        Assert.Equal(&H40, Image(a + EE_Off_RadioFlag) And &H40)
+        Assert.Equal("Gate 4", Form.rtbChanName.Text)
+        Assert.Equal("Analog", Form.cbChanType.Text)
+        Assert.Equal("446.100000", Form.rtbRxFreq.Text)
+        Assert.Equal("446.200000", Form.rtbTxFreq.Text)
+        Assert.Equal(5, Form.cmbAnalogSquelch.SelectedIndex)
+        Assert.True(Form.chkTxInhibit.Checked)
+        ' a change of type is asked for; No keeps the channel as it is
+        Assert.Equal(New String() {"Change Channel Type?"}, Answering(DialogResult.No, Sub() ChangeType(2)).ToArray())
+        Assert.Equal("Analog", Form.cbChanType.Text)
+        Assert.Equal(1, CInt(RadioData.UserPrefs.TypeFlag(3)))
+    End Sub
+
+    '--- a frequency table entry stores its table number (BCD) as RX and TX
+    <Fact>
+    Public Sub FrequencyTableIsSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SelectChannel(5)
+                ChangeType(1)
+                Form.cmbFrqTable.SelectedIndex = 2
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(5)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(5, 0)
+        Dim Bcd As Byte = BinToBcd(UHF_Freq_Table(1))
+        Assert.Equal(New Byte() {0, Bcd, 0, Bcd}, New Byte() {Image(a + EE_Off_RX_Freq), Image(a + EE_Off_RX_Freq + 1), Image(a + EE_Off_TX_Freq), Image(a + EE_Off_TX_Freq + 1)})
+        Assert.Equal(2, Form.cmbFrqTable.SelectedIndex)
+        Assert.Equal(FormatFreq(RadioData.FreqTable(1)), Form.rtbRxFreq.Text)
+        Assert.Equal(Form.rtbRxFreq.Text, Form.rtbTxFreq.Text)
+    End Sub
+
+    '--- a frequency outside the band or off the raster is refused and the last good one stays
+    <Fact>
+    Public Sub FrequencyOutsideRangeOrRasterIsRefused()
+        Dim Stored() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SelectChannel(2)
+                ChangeType(1)
+                Type(Form.rtbRxFreq, "446.1")
+                Stored = New Byte() {RadioData.UserPrefs.RXFreq(2, 0), RadioData.UserPrefs.RXFreq(2, 1)}
+                Type(Form.rtbRxFreq, "500.0")
+                Assert.Equal("446.100000", Form.rtbRxFreq.Text)
+                Type(Form.rtbRxFreq, "446.1011")
+                Assert.Equal("446.100000", Form.rtbRxFreq.Text)
+            End Sub)
+        Assert.Equal(New String() {"Out of Range!", "Invalid Frequency"}, Boxes.ToArray())
+        Assert.Equal(Stored, New Byte() {RadioData.UserPrefs.RXFreq(2, 0), RadioData.UserPrefs.RXFreq(2, 1)})
+    End Sub
+
+    '--- analog TX DQC (inverted), RX CTCSS and a DTMF PTT ANI
+    <Fact>
+    Public Sub AnalogSignallingIsSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SelectChannel(6)
+                ChangeType(1)
+                Type(Form.rtbRxFreq, "446.3")
+                Form.cmbTxScc.SelectedIndex = 60
+                Form.chkQCEncodePol.Checked = True
+                Handler("chkQCEncodePol_Click", Form.chkQCEncodePol)
+                Form.cmbRxScc.SelectedIndex = 12
+                Form.OptANI_DTMFEn.Checked = True
+                Form.rtbANI_IDCode.Text = "12*"
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(6)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(6, 0)
+        Dim Code As Integer = Convert.ToInt32(Trim(Strings.Right(CStr(Form.cmbTxScc.Items(60)), 3)), 8)
+        Assert.Equal(&H80 Or &H40 Or &H20 Or (Code >> 8), CInt(Image(a + EE_Off_AnaTXFlag)))
+        Assert.Equal(Code And &HFF, CInt(Image(a + EE_Off_AnaTX_QC)))
+        Assert.Equal(0, CInt(Image(a + EE_Off_AnaRXFlag)))
+        Assert.Equal(&H12, CInt(Image(a + EE_Off_AnaRX_QC)))
+        Assert.Equal(New Byte() {&H31, &H2E}, New Byte() {Image(a + EE_Off_Ana_DTMFSelcall), Image(a + EE_Off_Ana_DTMFSelcall + 1)})
+        Assert.Equal(60, Form.cmbTxScc.SelectedIndex)
+        Assert.True(Form.chkQCEncodePol.Checked)
+        Assert.Equal(12, Form.cmbRxScc.SelectedIndex)
+        Assert.True(Form.OptANI_DTMFEn.Checked)
+        Assert.Equal("12*", Form.rtbANI_IDCode.Text)
+    End Sub
+
+    '--- the analog controls sent on a channel: controls 1 and 10 ticked in the list
+    <Fact>
+    Public Sub AnalogControlListIsSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Ticked() As Boolean = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                With RadioData.UserPrefs
+                    .ControlName(0) = "Gate" : .ControlEnType(0) = 4 : .CntlDTMFselcallCode(0) = "123"
+                    .ControlName(9) = "Door" : .ControlEnType(9) = 8 : .CntlDTMFselcallCode(9) = "456"
+                End With
+                SelectChannel(7)
+                ChangeType(1)
+                Type(Form.rtbRxFreq, "446.3")
+                Handler("cmdP1AnalogControls_Click", Form.cmdP1AnalogControls)
+                Form.chkP1AnalogControlName1.Checked = True
+                Form.chkP1AnalogControlName10.Checked = True
+                Handler("cmdP1AnalogControlsListOK_Click", Form.cmdP1AnalogControlsListOK)
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(7)
+                Handler("cmdP1AnalogControls_Click", Form.cmdP1AnalogControls)
+                Ticked = {Form.chkP1AnalogControlName1.Checked, Form.chkP1AnalogControlName2.Checked, Form.chkP1AnalogControlName10.Checked}
+                Handler("cmdP1AnalogControlsListOK_Click", Form.cmdP1AnalogControlsListOK)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(7, 0)
+        Assert.Equal(New Byte() {1, 2}, New Byte() {Image(a + EE_Off_AnaTX_CntlList), Image(a + EE_Off_AnaTX_CntlList + 1)})
+        Assert.Equal(New Boolean() {True, False, True}, Ticked)
+    End Sub
+
+    '--- DTMF paging decode with a group call; a channel click while the panel is open closes it
+    '--- through its OK
+    <Fact>
+    Public Sub PagingDecodeIsSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Shown() As String = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SelectChannel(8)
+                ChangeType(1)
+                Type(Form.rtbRxFreq, "446.3")
+                Handler("cmdPagingDecode_Click", Form.cmdPagingDecode)
+                Form.rbRXInbandANI_DTMF.Checked = True
+                Form.chkGroupCallPagDec.Checked = True
+                Handler("chkRingToneEnable_Click", Form.chkGroupCallPagDec)
+                Form.chkAutoResetPagDec.Checked = True
+                Form.rtbDecodeUnitCode.Text = "123"
+                Form.rtbGrpCall.Text = "45"
+                Form.rtbResetTime.Text = "20"
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(8)
+                Handler("cmdPagingDecode_Click", Form.cmdPagingDecode)
+                Shown = {Form.cmdPagingDecode.Text, CStr(Form.rbRXInbandANI_DTMF.Checked), Form.rtbDecodeUnitCode.Text, Form.rtbGrpCall.Text, Form.rtbResetTime.Text}
+                Handler("cmdPagingDecodeOK_Click", Form.cmdPagingDecodeOK)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(8, 0)
+        Assert.Equal(&H20, Image(a + EE_Off_AnaRXFlag) And &H30)
+        Assert.Equal(&H60, Image(a + EE_Off_AnaInbandDecodeFlag) And &H60)
+        Assert.Equal(New Byte() {&H31, &H23}, New Byte() {Image(a + EE_Off_DTMF_Selcall_DecNumb), Image(a + EE_Off_DTMF_Selcall_DecNumb + 1)})
+        Assert.Equal(New Byte() {&H24, &H50}, New Byte() {Image(a + EE_Off_Ana_GroupCall), Image(a + EE_Off_Ana_GroupCall + 1)})
+        Assert.Equal(20, CInt(Image(a + EE_Off_AnaDecResetTime)))
+        Assert.Equal(New String() {"DTMF", "True", "123", "45", "20"}, Shown)
+    End Sub
+
+    '--- DMR channel: color codes, slot 2, repeater, TX contact and DMR squelch
+    <Fact>
+    Public Sub DmrSettingsAreSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SetContacts()
+                SelectChannel(9)
+                ChangeType(2)
+                Form.cmbTX_ColorCode.SelectedIndex = 5
+                Form.cmbRX_ColorCode.SelectedIndex = 7
+                Form.cmbSlotSelection.SelectedIndex = 1
+                Form.chkRepeaterModeEn.Checked = True
+                Handler("chkRepeaterModeEn_Click", Form.chkRepeaterModeEn)
+                Form.cmbDMR_TX_Prim_Contact.SelectedIndex = 3
+                Form.cmbDMRSquelch.SelectedIndex = 4
+                Type(Form.rtbRxFreq, "446.5")
+                Type(Form.rtbTxFreq, "446.5")
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(9)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(9, 0)
+        Assert.Equal(2, CInt(Image(a + EE_Off_TypeFlag)))
+        Assert.Equal(&HC0, CInt(Image(a + EE_Off_DMR_Flag0)))
+        Assert.Equal(7, CInt(Image(a + EE_Off_DMR_RX_Flag)))
+        Assert.Equal(5, CInt(Image(a + EE_Off_DMR_TX_Color_Code)))
+        Assert.Equal(3, CInt(Image(a + EE_Off_DMR_Prim_TX_Contact)))
+        Assert.Equal(4, Image(a + EE_Off_Squelch) >> 4)
+        Assert.Equal("DMR", Form.cbChanType.Text)
+        Assert.Equal(5, Form.cmbTX_ColorCode.SelectedIndex)
+        Assert.Equal(7, Form.cmbRX_ColorCode.SelectedIndex)
+        Assert.Equal(1, Form.cmbSlotSelection.SelectedIndex)
+        Assert.True(Form.chkRepeaterModeEn.Checked)
+        Assert.Equal("Yard Group Call", Form.cmbDMR_TX_Prim_Contact.Text)
+        Assert.Equal(4, Form.cmbDMRSquelch.SelectedIndex)
+    End Sub
+
+    '--- Mixed Mode channel (a file from a radio with firmware above 50.01): analog TX, hang
+    '--- time, TDMA, color codes, TX contact and TX tone; the channel is visited twice
+    <Fact>
+    Public Sub MixedSettingsAreSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                fwrev = 51.0F
+                SaveAndReopen()
+                SetContacts()
+                SelectChannel(10)
+                ChangeType(3)
+                Form.rbMixedChanTX_ModeAnalog.Checked = True
+                Handler("rbMixedChanTX_ModeAnalog_Click", Form.rbMixedChanTX_ModeAnalog)
+                Type(Form.rtbMixedChanHangTime, "20")
+                Form.cmbTDMAMode.SelectedIndex = 1
+                Form.cmbRX_ColorCode.SelectedIndex = 3
+                Form.cmbTX_ColorCode.SelectedIndex = 4
+                Form.cmbDMR_TX_Prim_Contact.SelectedIndex = 2
+                Form.cmbTxScc.SelectedIndex = 10
+                Type(Form.rtbRxFreq, "446.5")
+                Type(Form.rtbTxFreq, "446.5")
+                SelectChannel(0)
+                SelectChannel(10)
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(10)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(10, 0)
+        Assert.Equal(3, CInt(Image(a + EE_Off_TypeFlag)))
+        Assert.Equal(2, CInt(Image(a + EE_Off_DMR_Flag0)))
+        Assert.Equal(3, CInt(Image(a + EE_Off_DMR_RX_Flag)))
+        Assert.Equal(4, CInt(Image(a + EE_Off_DMR_TX_Color_Code)))
+        Assert.Equal(2, CInt(Image(a + EE_Off_DMR_Prim_TX_Contact)))
+        Assert.Equal(New Byte() {0, 20}, New Byte() {Image(a + EE_Off_DMR_Prim_TX_Contact + 1), Image(a + EE_Off_DMR_Prim_TX_Contact + 2)})
+        Assert.Equal(&H10, CInt(Image(a + EE_Off_AnaTX_QC)))
+        Assert.Equal("Mixed Mode", Form.cbChanType.Text)
+        Assert.True(Form.rbMixedChanTX_ModeAnalog.Checked)
+        Assert.Equal("20", Form.rtbMixedChanHangTime.Text)
+        Assert.Equal(1, Form.cmbTDMAMode.SelectedIndex)
+        Assert.Equal(3, Form.cmbRX_ColorCode.SelectedIndex)
+        Assert.Equal(4, Form.cmbTX_ColorCode.SelectedIndex)
+        Assert.Equal("Bob Individual Call", Form.cmbDMR_TX_Prim_Contact.Text)
+        Assert.Equal(10, Form.cmbTxScc.SelectedIndex)
+    End Sub
+
+    '--- the P1 TX contact list of a DMR channel: contacts 2 and 20 ticked
+    <Fact>
+    Public Sub TxContactListIsSavedAndReopened()
+        Dim Image() As Byte = Nothing
+        Dim Ticked() As Boolean = Nothing
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SetContacts()
+                SelectChannel(11)
+                ChangeType(2)
+                Type(Form.rtbRxFreq, "446.3")
+                Handler("cmdDMR_P1Contacts_Click", Form.cmdDMR_TX_Contacts)
+                Form.chkDMR_P1Contact_2.Checked = True
+                Form.chkDMR_P1Contact_20.Checked = True
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(11)
+                Handler("cmdDMR_P1Contacts_Click", Form.cmdDMR_TX_Contacts)
+                Ticked = {Form.chkDMR_P1Contact_2.Checked, Form.chkDMR_P1Contact_5.Checked, Form.chkDMR_P1Contact_20.Checked}
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(11, EE_Off_DMR_TX_ContactList)
+        Assert.Equal(New Byte() {2, 0, 8, 0, 0, 0}, New Byte() {Image(a), Image(a + 1), Image(a + 2), Image(a + 3), Image(a + 4), Image(a + 5)})
+        Assert.Equal(New Boolean() {True, False, True}, Ticked)
+    End Sub
+
+    '--- the RX group list of a DMR channel, closed by a click on another channel: the group
+    '--- ticked, and every Individual contact (type 2) always in
+    <Fact>
+    Public Sub RxGroupListIsSavedWhenAnotherChannelIsClicked()
+        Dim Image() As Byte = Nothing
+        Dim Shown As String = Nothing
+        Dim Ticked As Boolean
+        Dim Boxes = Answering(DialogResult.OK,
+            Sub()
+                OpenDefault(LANRERO477DMR)
+                SetContacts()
+                SelectChannel(12)
+                ChangeType(2)
+                Type(Form.rtbRxFreq, "446.3")
+                Handler("cmdDMR_RX_Contacts_Click", Form.cmdDMR_RX_Contacts)
+                Form.chkDMR_P1Contact_5.Checked = True
+                SelectChannel(0)
+                Image = SaveAndReopen()
+                SelectChannel(12)
+                Shown = Form.cmdDMR_RX_Contacts.Text
+                Handler("cmdDMR_RX_Contacts_Click", Form.cmdDMR_RX_Contacts)
+                Ticked = Form.chkDMR_P1Contact_5.Checked
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+            End Sub)
+        Assert.Empty(Boxes)
+        Dim a As Integer = Addr(12, EE_Off_DMR_RX_ContactList)
+        Assert.Equal(New Byte() {&H12, 0, 8, 0, 0, 0}, New Byte() {Image(a), Image(a + 1), Image(a + 2), Image(a + 3), Image(a + 4), Image(a + 5)})
+        Assert.Equal("RX Group List", Shown)
+        Assert.True(Ticked)
+    End Sub
+
+End Class
