@@ -4,10 +4,16 @@ Imports System.Reflection
 '--- address (channel record n at EE_ChanStart + 43 * n) and comes back after reopening
 '---------------------------------------------------------------------------------------
 Public Class ChannelTests
+    Implements IDisposable
 
     Private Const CHAN_LEN As Integer = 43
     Private ReadOnly Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
     Private ReadOnly FileName As String = Path.Combine(Path.GetTempPath(), "channel-tests.rdf")
+
+    '--- leaves the channel grid on row 1 again, where the other tests expect it
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
+    End Sub
 
     '--- calls one of the form's own handlers (most are Private)
     Private Sub Handler(ByVal Name As String, ByVal Sender As Object, Optional ByVal e As EventArgs = Nothing)
