@@ -4,7 +4,7 @@
 '--- working directory (the program opens it as its port) and whose far end, radio.pty, it
 '--- reads and writes. While plugged in it lists itself in usb-devices.txt for the stand-in
 '--- of Windows' USB device list. It speaks the protocol written at the top of
-'--- src/CommLink.vb: normal mode, the mainboard bootloader (*04, which unplugs it for about
+'--- src/Comm.vb: normal mode, the mainboard bootloader (*04, which unplugs it for about
 '--- a second and plugs it in again in boot mode) and the DMR board bootloader (*64).
 '--- Files in the working directory: radio-memory.bin (the 2048-byte memory, saved after each
 '--- write; a new one starts from <Model>_default.rdf), flash-main.bin and flash-dmr.bin
