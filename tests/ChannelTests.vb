@@ -1,4 +1,3 @@
-Imports System.Reflection
 '---------------------------------------------------------------------------------------
 '--- The Channel tab: each edit made on the form ends in the saved image at its EE_*
 '--- address (channel record n at EE_ChanStart + 43 * n) and comes back after reopening
@@ -7,38 +6,19 @@ Public Class ChannelTests
     Implements IDisposable
 
     Private Const CHAN_LEN As Integer = 43
-    Private ReadOnly Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
-    Private ReadOnly FileName As String = Path.Combine(Path.GetTempPath(), "channel-tests.rdf")
 
     '--- leaves the channel grid on row 1 again, where the other tests expect it
     Public Sub Dispose() Implements IDisposable.Dispose
-        Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
-    End Sub
-
-    '--- calls one of the form's own handlers (most are Private)
-    Private Sub Handler(ByVal Name As String, ByVal Sender As Object, Optional ByVal e As EventArgs = Nothing)
-        Try
-            GetType(frmMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, New Object() {Sender, If(e, EventArgs.Empty)})
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        Frm.dgvChSelect.CurrentCell = Frm.dgvChSelect.Rows(0).Cells(0)
     End Sub
 
     '--- runs Action, answering every message box that opens with Answer; returns their captions
     Private Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
         Dim Seen As New List(Of String)
-        Dim T As New Timer With {.Interval = 50}
-        AddHandler T.Tick, Sub()
-                               Dim Open As New List(Of Form)
-                               For Each F As Form In Application.OpenForms
-                                   If F IsNot Form AndAlso F.Modal Then Open.Add(F)
-                               Next
-                               For Each F As Form In Open
+        Dim T As Timer = Watch(Sub(F)
                                    Seen.Add(F.Text)
                                    F.DialogResult = Answer
-                               Next
-                           End Sub
-        T.Start()
+                               End Sub)
         Try
             Action()
         Finally
@@ -50,33 +30,14 @@ Public Class ChannelTests
 
     '--- File > Open of the model's default file, as mfileOpen does it once its dialog gave the name
     Private Sub OpenDefault(ByVal Model As Short)
-        Form.Show()
-        Application.DoEvents()
-        OpenFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, RTrim(CStr(RadioList(Model).DefNamePref)) & "_default.rdf"))
+        ShowForm()
+        OpenFile(DefaultFile(Model))
     End Sub
 
-    Private Sub OpenFile(ByVal Name As String)
-        Reading = True
-        Assert.True(DiskLayer.readData(RadioData, Name))
-        Assert.True(Comm.InBuftoRadioData(Comm.inbuf))
-        Assert.True(Form.LoadMainFormData())
-        Form.EnableMenus("mfileOpen")
-        Reading = False
-    End Sub
-
-    '--- File > Save as mfileSave does it once its dialog gave the name; returns the saved image
-    Private Function SaveFile() As Byte()
-        Assert.True(Form.SaveChannel())
-        Assert.True(Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId))
-        If File.Exists(FileName) Then File.Delete(FileName)
-        Assert.True(DiskLayer.writeData(RadioData, FileName))
-        Return CType(Comm.outBuf.Clone(), Byte())
-    End Function
-
+    '--- File > Save, then File > Open of the saved file; returns the saved image
     Private Function SaveAndReopen() As Byte()
-        Dim Image() As Byte = SaveFile()
-        OpenFile(FileName)
-        Return Image
+        Assert.True(Frm.SaveChannel())
+        Return Reopen()
     End Function
 
     Private Shared Function Addr(ByVal Chan As Integer, ByVal Offset As Integer) As Integer
@@ -85,22 +46,14 @@ Public Class ChannelTests
 
     '--- a click on a row of the channel grid
     Private Sub SelectChannel(ByVal Row As Integer)
-        Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(Row).Cells(0)
-        Handler("dgvChSelect_Click", Form.dgvChSelect)
+        Frm.dgvChSelect.CurrentCell = Frm.dgvChSelect.Rows(Row).Cells(0)
+        Handler("dgvChSelect_Click", Frm.dgvChSelect)
     End Sub
 
     '--- the user picks a channel type from the list
     Private Sub ChangeType(ByVal Index As Integer)
-        Handler("cbChanType_MouseDown", Form.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Form.cbChanType.SelectedIndex = Index
-    End Sub
-
-    '--- the user types Text into a box and presses Enter
-    Private Sub Type(ByVal Box As RichTextBox, ByVal Text As String)
-        Handler("rtb_Enter", Box)
-        Box.Text = Text
-        Handler("rtb_KeyDown", Box, New KeyEventArgs(Keys.Enter))
-        Handler("rtb_KeyPress", Box, New KeyPressEventArgs(ChrW(13)))
+        Handler("cbChanType_MouseDown", Frm.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Frm.cbChanType.SelectedIndex = Index
     End Sub
 
     '--- DMR contacts as the DMR Contacts tab leaves them: Group 1 and 5, Individual 2 and 20
@@ -122,11 +75,11 @@ Public Class ChannelTests
                 OpenDefault(LANRERO477DMR)
                 SelectChannel(3)
                 ChangeType(1)
-                Type(Form.rtbChanName, "Gate 4")
-                Type(Form.rtbRxFreq, "446.1")
-                Type(Form.rtbTxFreq, "446.2")
-                Form.cmbAnalogSquelch.SelectedIndex = 5
-                Form.chkTxInhibit.Checked = True
+                TypeEnter(Frm.rtbChanName, "Gate 4")
+                TypeEnter(Frm.rtbRxFreq, "446.1")
+                TypeEnter(Frm.rtbTxFreq, "446.2")
+                Frm.cmbAnalogSquelch.SelectedIndex = 5
+                Frm.chkTxInhibit.Checked = True
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(3)
@@ -139,15 +92,15 @@ Public Class ChannelTests
         Assert.Equal(strToFreq("446200000"), Image(a + EE_Off_TX_Freq) * 256 + Image(a + EE_Off_TX_Freq + 1))
         Assert.Equal(5, Image(a + EE_Off_Squelch) And &HF)
         Assert.Equal(&H40, Image(a + EE_Off_RadioFlag) And &H40)
-        Assert.Equal("Gate 4", Form.rtbChanName.Text)
-        Assert.Equal("Analog", Form.cbChanType.Text)
-        Assert.Equal("446.100000", Form.rtbRxFreq.Text)
-        Assert.Equal("446.200000", Form.rtbTxFreq.Text)
-        Assert.Equal(5, Form.cmbAnalogSquelch.SelectedIndex)
-        Assert.True(Form.chkTxInhibit.Checked)
+        Assert.Equal("Gate 4", Frm.rtbChanName.Text)
+        Assert.Equal("Analog", Frm.cbChanType.Text)
+        Assert.Equal("446.100000", Frm.rtbRxFreq.Text)
+        Assert.Equal("446.200000", Frm.rtbTxFreq.Text)
+        Assert.Equal(5, Frm.cmbAnalogSquelch.SelectedIndex)
+        Assert.True(Frm.chkTxInhibit.Checked)
         ' a change of type is asked for; No keeps the channel as it is
         Assert.Equal(New String() {"Change Channel Type?"}, Answering(DialogResult.No, Sub() ChangeType(2)).ToArray())
-        Assert.Equal("Analog", Form.cbChanType.Text)
+        Assert.Equal("Analog", Frm.cbChanType.Text)
         Assert.Equal(1, CInt(RadioData.UserPrefs.TypeFlag(3)))
     End Sub
 
@@ -160,7 +113,7 @@ Public Class ChannelTests
                 OpenDefault(LANRERO477DMR)
                 SelectChannel(5)
                 ChangeType(1)
-                Form.cmbFrqTable.SelectedIndex = 2
+                Frm.cmbFrqTable.SelectedIndex = 2
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(5)
@@ -169,9 +122,9 @@ Public Class ChannelTests
         Dim a As Integer = Addr(5, 0)
         Dim Bcd As Byte = BinToBcd(UHF_Freq_Table(1))
         Assert.Equal(New Byte() {0, Bcd, 0, Bcd}, New Byte() {Image(a + EE_Off_RX_Freq), Image(a + EE_Off_RX_Freq + 1), Image(a + EE_Off_TX_Freq), Image(a + EE_Off_TX_Freq + 1)})
-        Assert.Equal(2, Form.cmbFrqTable.SelectedIndex)
-        Assert.Equal(FormatFreq(RadioData.FreqTable(1)), Form.rtbRxFreq.Text)
-        Assert.Equal(Form.rtbRxFreq.Text, Form.rtbTxFreq.Text)
+        Assert.Equal(2, Frm.cmbFrqTable.SelectedIndex)
+        Assert.Equal(FormatFreq(RadioData.FreqTable(1)), Frm.rtbRxFreq.Text)
+        Assert.Equal(Frm.rtbRxFreq.Text, Frm.rtbTxFreq.Text)
     End Sub
 
     '--- a frequency outside the band or off the raster is refused and the last good one stays
@@ -183,12 +136,12 @@ Public Class ChannelTests
                 OpenDefault(LANRERO477DMR)
                 SelectChannel(2)
                 ChangeType(1)
-                Type(Form.rtbRxFreq, "446.1")
+                TypeEnter(Frm.rtbRxFreq, "446.1")
                 Stored = New Byte() {RadioData.UserPrefs.RXFreq(2, 0), RadioData.UserPrefs.RXFreq(2, 1)}
-                Type(Form.rtbRxFreq, "500.0")
-                Assert.Equal("446.100000", Form.rtbRxFreq.Text)
-                Type(Form.rtbRxFreq, "446.1011")
-                Assert.Equal("446.100000", Form.rtbRxFreq.Text)
+                TypeEnter(Frm.rtbRxFreq, "500.0")
+                Assert.Equal("446.100000", Frm.rtbRxFreq.Text)
+                TypeEnter(Frm.rtbRxFreq, "446.1011")
+                Assert.Equal("446.100000", Frm.rtbRxFreq.Text)
             End Sub)
         Assert.Equal(New String() {"Out of Range!", "Invalid Frequency"}, Boxes.ToArray())
         Assert.Equal(Stored, New Byte() {RadioData.UserPrefs.RXFreq(2, 0), RadioData.UserPrefs.RXFreq(2, 1)})
@@ -203,30 +156,30 @@ Public Class ChannelTests
                 OpenDefault(LANRERO477DMR)
                 SelectChannel(6)
                 ChangeType(1)
-                Type(Form.rtbRxFreq, "446.3")
-                Form.cmbTxScc.SelectedIndex = 60
-                Form.chkQCEncodePol.Checked = True
-                Handler("chkQCEncodePol_Click", Form.chkQCEncodePol)
-                Form.cmbRxScc.SelectedIndex = 12
-                Form.OptANI_DTMFEn.Checked = True
-                Form.rtbANI_IDCode.Text = "12*"
+                TypeEnter(Frm.rtbRxFreq, "446.3")
+                Frm.cmbTxScc.SelectedIndex = 60
+                Frm.chkQCEncodePol.Checked = True
+                Handler("chkQCEncodePol_Click", Frm.chkQCEncodePol)
+                Frm.cmbRxScc.SelectedIndex = 12
+                Frm.OptANI_DTMFEn.Checked = True
+                Frm.rtbANI_IDCode.Text = "12*"
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(6)
             End Sub)
         Assert.Empty(Boxes)
         Dim a As Integer = Addr(6, 0)
-        Dim Code As Integer = Convert.ToInt32(Trim(Strings.Right(CStr(Form.cmbTxScc.Items(60)), 3)), 8)
+        Dim Code As Integer = Convert.ToInt32(Trim(Strings.Right(CStr(Frm.cmbTxScc.Items(60)), 3)), 8)
         Assert.Equal(&H80 Or &H40 Or &H20 Or (Code >> 8), CInt(Image(a + EE_Off_AnaTXFlag)))
         Assert.Equal(Code And &HFF, CInt(Image(a + EE_Off_AnaTX_QC)))
         Assert.Equal(0, CInt(Image(a + EE_Off_AnaRXFlag)))
         Assert.Equal(&H12, CInt(Image(a + EE_Off_AnaRX_QC)))
         Assert.Equal(New Byte() {&H31, &H2E}, New Byte() {Image(a + EE_Off_Ana_DTMFSelcall), Image(a + EE_Off_Ana_DTMFSelcall + 1)})
-        Assert.Equal(60, Form.cmbTxScc.SelectedIndex)
-        Assert.True(Form.chkQCEncodePol.Checked)
-        Assert.Equal(12, Form.cmbRxScc.SelectedIndex)
-        Assert.True(Form.OptANI_DTMFEn.Checked)
-        Assert.Equal("12*", Form.rtbANI_IDCode.Text)
+        Assert.Equal(60, Frm.cmbTxScc.SelectedIndex)
+        Assert.True(Frm.chkQCEncodePol.Checked)
+        Assert.Equal(12, Frm.cmbRxScc.SelectedIndex)
+        Assert.True(Frm.OptANI_DTMFEn.Checked)
+        Assert.Equal("12*", Frm.rtbANI_IDCode.Text)
     End Sub
 
     '--- the analog controls sent on a channel: controls 1 and 10 ticked in the list
@@ -243,17 +196,17 @@ Public Class ChannelTests
                 End With
                 SelectChannel(7)
                 ChangeType(1)
-                Type(Form.rtbRxFreq, "446.3")
-                Handler("cmdP1AnalogControls_Click", Form.cmdP1AnalogControls)
-                Form.chkP1AnalogControlName1.Checked = True
-                Form.chkP1AnalogControlName10.Checked = True
-                Handler("cmdP1AnalogControlsListOK_Click", Form.cmdP1AnalogControlsListOK)
+                TypeEnter(Frm.rtbRxFreq, "446.3")
+                Handler("cmdP1AnalogControls_Click", Frm.cmdP1AnalogControls)
+                Frm.chkP1AnalogControlName1.Checked = True
+                Frm.chkP1AnalogControlName10.Checked = True
+                Handler("cmdP1AnalogControlsListOK_Click", Frm.cmdP1AnalogControlsListOK)
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(7)
-                Handler("cmdP1AnalogControls_Click", Form.cmdP1AnalogControls)
-                Ticked = {Form.chkP1AnalogControlName1.Checked, Form.chkP1AnalogControlName2.Checked, Form.chkP1AnalogControlName10.Checked}
-                Handler("cmdP1AnalogControlsListOK_Click", Form.cmdP1AnalogControlsListOK)
+                Handler("cmdP1AnalogControls_Click", Frm.cmdP1AnalogControls)
+                Ticked = {Frm.chkP1AnalogControlName1.Checked, Frm.chkP1AnalogControlName2.Checked, Frm.chkP1AnalogControlName10.Checked}
+                Handler("cmdP1AnalogControlsListOK_Click", Frm.cmdP1AnalogControlsListOK)
             End Sub)
         Assert.Empty(Boxes)
         Dim a As Integer = Addr(7, 0)
@@ -272,21 +225,21 @@ Public Class ChannelTests
                 OpenDefault(LANRERO477DMR)
                 SelectChannel(8)
                 ChangeType(1)
-                Type(Form.rtbRxFreq, "446.3")
-                Handler("cmdPagingDecode_Click", Form.cmdPagingDecode)
-                Form.rbRXInbandANI_DTMF.Checked = True
-                Form.chkGroupCallPagDec.Checked = True
-                Handler("chkRingToneEnable_Click", Form.chkGroupCallPagDec)
-                Form.chkAutoResetPagDec.Checked = True
-                Form.rtbDecodeUnitCode.Text = "123"
-                Form.rtbGrpCall.Text = "45"
-                Form.rtbResetTime.Text = "20"
+                TypeEnter(Frm.rtbRxFreq, "446.3")
+                Handler("cmdPagingDecode_Click", Frm.cmdPagingDecode)
+                Frm.rbRXInbandANI_DTMF.Checked = True
+                Frm.chkGroupCallPagDec.Checked = True
+                Handler("chkRingToneEnable_Click", Frm.chkGroupCallPagDec)
+                Frm.chkAutoResetPagDec.Checked = True
+                Frm.rtbDecodeUnitCode.Text = "123"
+                Frm.rtbGrpCall.Text = "45"
+                Frm.rtbResetTime.Text = "20"
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(8)
-                Handler("cmdPagingDecode_Click", Form.cmdPagingDecode)
-                Shown = {Form.cmdPagingDecode.Text, CStr(Form.rbRXInbandANI_DTMF.Checked), Form.rtbDecodeUnitCode.Text, Form.rtbGrpCall.Text, Form.rtbResetTime.Text}
-                Handler("cmdPagingDecodeOK_Click", Form.cmdPagingDecodeOK)
+                Handler("cmdPagingDecode_Click", Frm.cmdPagingDecode)
+                Shown = {Frm.cmdPagingDecode.Text, CStr(Frm.rbRXInbandANI_DTMF.Checked), Frm.rtbDecodeUnitCode.Text, Frm.rtbGrpCall.Text, Frm.rtbResetTime.Text}
+                Handler("cmdPagingDecodeOK_Click", Frm.cmdPagingDecodeOK)
             End Sub)
         Assert.Empty(Boxes)
         Dim a As Integer = Addr(8, 0)
@@ -308,15 +261,15 @@ Public Class ChannelTests
                 SetContacts()
                 SelectChannel(9)
                 ChangeType(2)
-                Form.cmbTX_ColorCode.SelectedIndex = 5
-                Form.cmbRX_ColorCode.SelectedIndex = 7
-                Form.cmbSlotSelection.SelectedIndex = 1
-                Form.chkRepeaterModeEn.Checked = True
-                Handler("chkRepeaterModeEn_Click", Form.chkRepeaterModeEn)
-                Form.cmbDMR_TX_Prim_Contact.SelectedIndex = 3
-                Form.cmbDMRSquelch.SelectedIndex = 4
-                Type(Form.rtbRxFreq, "446.5")
-                Type(Form.rtbTxFreq, "446.5")
+                Frm.cmbTX_ColorCode.SelectedIndex = 5
+                Frm.cmbRX_ColorCode.SelectedIndex = 7
+                Frm.cmbSlotSelection.SelectedIndex = 1
+                Frm.chkRepeaterModeEn.Checked = True
+                Handler("chkRepeaterModeEn_Click", Frm.chkRepeaterModeEn)
+                Frm.cmbDMR_TX_Prim_Contact.SelectedIndex = 3
+                Frm.cmbDMRSquelch.SelectedIndex = 4
+                TypeEnter(Frm.rtbRxFreq, "446.5")
+                TypeEnter(Frm.rtbTxFreq, "446.5")
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(9)
@@ -329,13 +282,13 @@ Public Class ChannelTests
         Assert.Equal(5, CInt(Image(a + EE_Off_DMR_TX_Color_Code)))
         Assert.Equal(3, CInt(Image(a + EE_Off_DMR_Prim_TX_Contact)))
         Assert.Equal(4, Image(a + EE_Off_Squelch) >> 4)
-        Assert.Equal("DMR", Form.cbChanType.Text)
-        Assert.Equal(5, Form.cmbTX_ColorCode.SelectedIndex)
-        Assert.Equal(7, Form.cmbRX_ColorCode.SelectedIndex)
-        Assert.Equal(1, Form.cmbSlotSelection.SelectedIndex)
-        Assert.True(Form.chkRepeaterModeEn.Checked)
-        Assert.Equal("Yard Group Call", Form.cmbDMR_TX_Prim_Contact.Text)
-        Assert.Equal(4, Form.cmbDMRSquelch.SelectedIndex)
+        Assert.Equal("DMR", Frm.cbChanType.Text)
+        Assert.Equal(5, Frm.cmbTX_ColorCode.SelectedIndex)
+        Assert.Equal(7, Frm.cmbRX_ColorCode.SelectedIndex)
+        Assert.Equal(1, Frm.cmbSlotSelection.SelectedIndex)
+        Assert.True(Frm.chkRepeaterModeEn.Checked)
+        Assert.Equal("Yard Group Call", Frm.cmbDMR_TX_Prim_Contact.Text)
+        Assert.Equal(4, Frm.cmbDMRSquelch.SelectedIndex)
     End Sub
 
     '--- Mixed Mode channel (a file from a radio with firmware above 50.01): analog TX, hang
@@ -351,16 +304,16 @@ Public Class ChannelTests
                 SetContacts()
                 SelectChannel(10)
                 ChangeType(3)
-                Form.rbMixedChanTX_ModeAnalog.Checked = True
-                Handler("rbMixedChanTX_ModeAnalog_Click", Form.rbMixedChanTX_ModeAnalog)
-                Type(Form.rtbMixedChanHangTime, "20")
-                Form.cmbTDMAMode.SelectedIndex = 1
-                Form.cmbRX_ColorCode.SelectedIndex = 3
-                Form.cmbTX_ColorCode.SelectedIndex = 4
-                Form.cmbDMR_TX_Prim_Contact.SelectedIndex = 2
-                Form.cmbTxScc.SelectedIndex = 10
-                Type(Form.rtbRxFreq, "446.5")
-                Type(Form.rtbTxFreq, "446.5")
+                Frm.rbMixedChanTX_ModeAnalog.Checked = True
+                Handler("rbMixedChanTX_ModeAnalog_Click", Frm.rbMixedChanTX_ModeAnalog)
+                TypeEnter(Frm.rtbMixedChanHangTime, "20")
+                Frm.cmbTDMAMode.SelectedIndex = 1
+                Frm.cmbRX_ColorCode.SelectedIndex = 3
+                Frm.cmbTX_ColorCode.SelectedIndex = 4
+                Frm.cmbDMR_TX_Prim_Contact.SelectedIndex = 2
+                Frm.cmbTxScc.SelectedIndex = 10
+                TypeEnter(Frm.rtbRxFreq, "446.5")
+                TypeEnter(Frm.rtbTxFreq, "446.5")
                 SelectChannel(0)
                 SelectChannel(10)
                 SelectChannel(0)
@@ -376,14 +329,14 @@ Public Class ChannelTests
         Assert.Equal(2, CInt(Image(a + EE_Off_DMR_Prim_TX_Contact)))
         Assert.Equal(New Byte() {0, 20}, New Byte() {Image(a + EE_Off_DMR_Prim_TX_Contact + 1), Image(a + EE_Off_DMR_Prim_TX_Contact + 2)})
         Assert.Equal(&H10, CInt(Image(a + EE_Off_AnaTX_QC)))
-        Assert.Equal("Mixed Mode", Form.cbChanType.Text)
-        Assert.True(Form.rbMixedChanTX_ModeAnalog.Checked)
-        Assert.Equal("20", Form.rtbMixedChanHangTime.Text)
-        Assert.Equal(1, Form.cmbTDMAMode.SelectedIndex)
-        Assert.Equal(3, Form.cmbRX_ColorCode.SelectedIndex)
-        Assert.Equal(4, Form.cmbTX_ColorCode.SelectedIndex)
-        Assert.Equal("Bob Individual Call", Form.cmbDMR_TX_Prim_Contact.Text)
-        Assert.Equal(10, Form.cmbTxScc.SelectedIndex)
+        Assert.Equal("Mixed Mode", Frm.cbChanType.Text)
+        Assert.True(Frm.rbMixedChanTX_ModeAnalog.Checked)
+        Assert.Equal("20", Frm.rtbMixedChanHangTime.Text)
+        Assert.Equal(1, Frm.cmbTDMAMode.SelectedIndex)
+        Assert.Equal(3, Frm.cmbRX_ColorCode.SelectedIndex)
+        Assert.Equal(4, Frm.cmbTX_ColorCode.SelectedIndex)
+        Assert.Equal("Bob Individual Call", Frm.cmbDMR_TX_Prim_Contact.Text)
+        Assert.Equal(10, Frm.cmbTxScc.SelectedIndex)
     End Sub
 
     '--- the P1 TX contact list of a DMR channel: contacts 2 and 20 ticked
@@ -397,17 +350,17 @@ Public Class ChannelTests
                 SetContacts()
                 SelectChannel(11)
                 ChangeType(2)
-                Type(Form.rtbRxFreq, "446.3")
-                Handler("cmdDMR_P1Contacts_Click", Form.cmdDMR_TX_Contacts)
-                Form.chkDMR_P1Contact_2.Checked = True
-                Form.chkDMR_P1Contact_20.Checked = True
-                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+                TypeEnter(Frm.rtbRxFreq, "446.3")
+                Handler("cmdDMR_P1Contacts_Click", Frm.cmdDMR_TX_Contacts)
+                Frm.chkDMR_P1Contact_2.Checked = True
+                Frm.chkDMR_P1Contact_20.Checked = True
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Frm.cmdDMR_TX_ContListOK_Button)
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(11)
-                Handler("cmdDMR_P1Contacts_Click", Form.cmdDMR_TX_Contacts)
-                Ticked = {Form.chkDMR_P1Contact_2.Checked, Form.chkDMR_P1Contact_5.Checked, Form.chkDMR_P1Contact_20.Checked}
-                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+                Handler("cmdDMR_P1Contacts_Click", Frm.cmdDMR_TX_Contacts)
+                Ticked = {Frm.chkDMR_P1Contact_2.Checked, Frm.chkDMR_P1Contact_5.Checked, Frm.chkDMR_P1Contact_20.Checked}
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Frm.cmdDMR_TX_ContListOK_Button)
             End Sub)
         Assert.Empty(Boxes)
         Dim a As Integer = Addr(11, EE_Off_DMR_TX_ContactList)
@@ -428,16 +381,16 @@ Public Class ChannelTests
                 SetContacts()
                 SelectChannel(12)
                 ChangeType(2)
-                Type(Form.rtbRxFreq, "446.3")
-                Handler("cmdDMR_RX_Contacts_Click", Form.cmdDMR_RX_Contacts)
-                Form.chkDMR_P1Contact_5.Checked = True
+                TypeEnter(Frm.rtbRxFreq, "446.3")
+                Handler("cmdDMR_RX_Contacts_Click", Frm.cmdDMR_RX_Contacts)
+                Frm.chkDMR_P1Contact_5.Checked = True
                 SelectChannel(0)
                 Image = SaveAndReopen()
                 SelectChannel(12)
-                Shown = Form.cmdDMR_RX_Contacts.Text
-                Handler("cmdDMR_RX_Contacts_Click", Form.cmdDMR_RX_Contacts)
-                Ticked = Form.chkDMR_P1Contact_5.Checked
-                Handler("cmdDMR_TX_ContListOK_Button_Click", Form.cmdDMR_TX_ContListOK_Button)
+                Shown = Frm.cmdDMR_RX_Contacts.Text
+                Handler("cmdDMR_RX_Contacts_Click", Frm.cmdDMR_RX_Contacts)
+                Ticked = Frm.chkDMR_P1Contact_5.Checked
+                Handler("cmdDMR_TX_ContListOK_Button_Click", Frm.cmdDMR_TX_ContListOK_Button)
             End Sub)
         Assert.Empty(Boxes)
         Dim a As Integer = Addr(12, EE_Off_DMR_RX_ContactList)

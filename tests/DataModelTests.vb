@@ -9,22 +9,16 @@ Public Class DataModelTests
     '--- the program's form, with the model defaults copied beside the running executable
     '--- (the test runner), where Init_Channels looks for them
     Private Shared Function MainForm() As frmMain
-        Dim Form As frmMain = LANRADOR.My.MyProject.Forms.frmMain
-        Form.Show()
-        Application.DoEvents()
+        Dim Form As frmMain = ShowForm()
         Form.pnlType.Enabled = True         ' the model list as at start (a radio read locks it)
         Reading = False
         Dim m As Short
         For Each m In Models
-            Dim Shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DefaultName(m))
-            Dim Beside As String = Path.Combine(Application.StartupPath, DefaultName(m))
+            Dim Shipped As String = DefaultFile(m)
+            Dim Beside As String = Path.Combine(Application.StartupPath, Path.GetFileName(Shipped))
             If File.Exists(Shipped) And Shipped <> Beside Then File.Copy(Shipped, Beside, True)
         Next
         Return Form
-    End Function
-
-    Private Shared Function DefaultName(ByVal m As Short) As String
-        Return RTrim(CStr(RadioList(m).DefNamePref)) & "_default.rdf"
     End Function
 
     Private Shared Function Image() As Byte()
@@ -78,11 +72,11 @@ Public Class DataModelTests
             End If
             Assert.True(Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId))
             Dim OutDir As String = Environment.GetEnvironmentVariable("LANRADOR_MAKE_DEFAULTS")
-            Dim Made As String = Path.Combine(If(OutDir, Path.GetTempPath()), DefaultName(m))
+            Dim Made As String = Path.Combine(If(OutDir, Path.GetTempPath()), Path.GetFileName(DefaultFile(m)))
             If File.Exists(Made) Then File.Delete(Made)
             Assert.True(DiskLayer.writeData(RadioData, Made))
             If OutDir Is Nothing Then
-                Assert.Equal(File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DefaultName(m))), File.ReadAllBytes(Made))
+                Assert.Equal(File.ReadAllBytes(DefaultFile(m)), File.ReadAllBytes(Made))
                 File.Delete(Made)
             End If
         Next
@@ -94,9 +88,7 @@ Public Class DataModelTests
         Dim Form As frmMain = MainForm()
         Dim m As Short
         For Each m In Models
-            Form.cmbType.SelectedIndex = RadioList(m).DropDownPos
-            Application.DoEvents()
-            Assert.Equal(RTrim(CStr(RadioList(m).DefNamePref)), ModelName)
+            ChooseModel(m)
             Assert.Equal(20, CInt(RadioData.UserPrefs.ChnlLim))
             Assert.Equal(If(RadioList(m).Band = VHF_BAND, "136.700000 MHz", "410.000000 MHz"), Form.lblMinFreq.Text)
             Dim t As Integer
@@ -111,22 +103,15 @@ Public Class DataModelTests
     <Fact>
     Public Sub SaveThenOpenGivesTheSameImage()
         Dim Form As frmMain = MainForm()
-        Form.cmbType.SelectedIndex = RadioList(R477DMR).DropDownPos
-        Application.DoEvents()
+        ChooseModel(R477DMR)
         RadioData.UserPrefs.ChanName(3) = "Gate"
         RadioData.UserPrefs.EECust = "Customer 7"
         Dim FileName As String = Path.Combine(Path.GetTempPath(), "dm-save.rdf")
-        ' mfileSave: RadioDataToOutbuf, then what saveRadioData does once the dialog gave FileName
-        Assert.True(Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId))
-        Assert.True(DiskLayer.writeData(RadioData, FileName))
-        Dim Saved() As Byte = CType(Comm.outBuf.Clone(), Byte())
+        Dim Saved() As Byte = SaveFile(FileName)
         Assert.Equal("LANRERO_1", Text.Encoding.ASCII.GetString(File.ReadAllBytes(FileName), 0, 9))
 
         RadioData.Initialize()
-        ' RecallRadioData: what readRadioData does once the dialog gave FileName, then InBuftoRadioData
-        Assert.True(DiskLayer.readData(RadioData, FileName))
-        Assert.True(Comm.InBuftoRadioData(Comm.inbuf))
-        Assert.True(Form.LoadMainFormData())
+        OpenFile(FileName)
         Assert.Equal(Saved, Image())
         Assert.Equal("R-477DMR", ModelName)
         Assert.Equal("Gate", CStr(Form.dgvChSelect.Rows(3).Cells(0).Value))
@@ -141,7 +126,7 @@ Public Class DataModelTests
         MainForm()
         Dim m As Short
         For Each m In Models
-            Assert.True(DiskLayer.readData(RadioData, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DefaultName(m))))
+            Assert.True(DiskLayer.readData(RadioData, DefaultFile(m)))
             Comm.InBuftoRadioData(Comm.inbuf)
             Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId)
             Assert.Equal(Image(), Comm.outBuf)

@@ -13,7 +13,7 @@ Public Class RadioFixture
     Public Seen As New List(Of String)
     Private Radio As Process
     Private OldDir As String = Environment.CurrentDirectory
-    Private WithEvents DialogTimer As New Timer With {.Interval = 100}
+    Private DialogTimer As Timer
 
     Public Sub New()
         Dim Bin As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
@@ -25,29 +25,22 @@ Public Class RadioFixture
         Loop
         Environment.CurrentDirectory = RunDir
         CurrComPort = 7
-        DialogTimer.Start()
-    End Sub
-
-    Private Sub DialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DialogTimer.Tick
-        For Each f As Form In Application.OpenForms
-            If Not TypeOf f Is frmMain And f.Visible Then
-                Seen.Add(f.Text)
-                For Each t As TextBox In f.Controls.OfType(Of TextBox)()
-                    t.Text = Answers.Dequeue()
-                Next
-                If f.AcceptButton Is Nothing Then f.Close() Else f.AcceptButton.PerformClick()
-                Exit For
-            End If
-        Next
+        DialogTimer = Watch(Sub(f)
+                                Seen.Add(f.Text)
+                                For Each t As TextBox In f.Controls.OfType(Of TextBox)()
+                                    t.Text = Answers.Dequeue()
+                                Next
+                                Accept(f)
+                            End Sub)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         DialogTimer.Stop()
-        Global.LANRADOR.My.MyProject.Forms.frmMain.SerialPort1.Close()
+        Frm.SerialPort1.Close()
         Process.Start("kill", CStr(Radio.Id)).WaitForExit()
         Radio.WaitForExit()
         Environment.CurrentDirectory = OldDir
-        Global.LANRADOR.My.MyProject.Forms.frmMain.FindPorts()   'the program notices the cable is gone
+        Frm.FindPorts()   'the program notices the cable is gone
         Directory.Delete(RunDir, True)
     End Sub
 

@@ -6,32 +6,16 @@
 Public Class RadioTabTests
     Implements IDisposable
 
-    '--- the default instance the program's modules use
-    Private Shared ReadOnly Property Frm As frmMain
-        Get
-            Return Global.LANRADOR.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
     '--- every message box shown is closed and its title kept; none may be left unasked for
     Private ReadOnly Boxes As New List(Of String)
-    Private ReadOnly Watch As New Timer With {.Interval = 200}
-
-    Public Sub New()
-        AddHandler Watch.Tick, Sub()
-                                   For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If F IsNot Frm And F.Visible Then
-                                           Boxes.Add(F.Text)
-                                           F.Close()
-                                       End If
-                                   Next
-                               End Sub
-        Watch.Start()
-    End Sub
+    Private ReadOnly Closer As Timer = Watch(Sub(F)
+                                                 Boxes.Add(F.Text)
+                                                 F.Close()
+                                             End Sub)
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Watch.Stop()
-        Watch.Dispose()
+        Closer.Stop()
+        Closer.Dispose()
         ' the data as at start, for the tests that follow
         RadioData.UserPrefs = Nothing
         RadioData.ScanInfo = Nothing
@@ -49,36 +33,6 @@ Public Class RadioTabTests
         Boxes.Clear()
     End Function
 
-    '--- chooses a model in the model list, which loads its default file from beside the program
-    Private Shared Sub LoadModel(ByVal Model As Short)
-        Frm.Show()
-        Frm.pnlType.Enabled = True          ' the model list as at start (a radio read locks it)
-        Frm.cmbType.SelectedIndex = RadioList(Model).DropDownPos
-        Application.DoEvents()
-        Assert.Equal(RTrim(CStr(RadioList(Model).DefNamePref)), ModelName)
-    End Sub
-
-    '--- File > Save without its dialog: the image the file gets
-    Private Shared Function SaveImage() As Byte()
-        Assert.True(Comm.RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId))
-        Return CType(Comm.outBuf.Clone(), Byte())
-    End Function
-
-    '--- File > Save to a file, then File > Open of it, past their dialogs
-    Private Shared Sub Reopen()
-        Dim FileName As String = Path.Combine(Path.GetTempPath(), "radiotab-test.rdf")
-        SaveImage()
-        Assert.True(DiskLayer.writeData(RadioData, FileName))
-        RadioData.Initialize()
-        Reading = True
-        Assert.True(DiskLayer.readData(RadioData, FileName))
-        Assert.True(Comm.InBuftoRadioData(Comm.inbuf))
-        Assert.True(Frm.LoadMainFormData())
-        Frm.EnableMenus("mfileOpen")
-        Reading = False
-        Application.DoEvents()
-    End Sub
-
     '--- addresses where two images differ
     Private Shared Function Changed(ByVal Before() As Byte, ByVal After() As Byte) As List(Of Integer)
         Dim Result As New List(Of Integer)
@@ -93,9 +47,6 @@ Public Class RadioTabTests
     End Function
 
     '--- a user's click, text entry and row choice, raised through the controls' own events
-    Private Shared Sub Raise(ByVal Ctl As Control, ByVal OnName As String, ByVal Args As EventArgs)
-        Ctl.GetType().GetMethod(OnName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {Args.GetType()}, Nothing).Invoke(Ctl, {Args})
-    End Sub
     Private Shared Sub Click(ByVal Ctl As Control)
         Raise(Ctl, "OnClick", EventArgs.Empty)
     End Sub
@@ -103,12 +54,6 @@ Public Class RadioTabTests
         Raise(Box, "OnEnter", EventArgs.Empty)
         Box.Text = Text
         Raise(Box, "OnLeave", EventArgs.Empty)
-    End Sub
-    Private Shared Sub TypeEnter(ByVal Box As RichTextBox, ByVal Text As String)
-        Raise(Box, "OnEnter", EventArgs.Empty)
-        Box.Text = Text
-        Raise(Box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Raise(Box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
     Private Shared Sub PickRow(ByVal Grid As DataGridView, ByVal Row As Integer)
         Grid.CurrentCell = Grid.Rows(Row).Cells(0)
@@ -126,16 +71,16 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub RadioIdentificationIsSavedAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         ShowPage(0, Frm.pnlRadioConfig)
-        Dim Before() As Byte = SaveImage()
+        Dim Before() As Byte = SaveFile()
 
         Type(Frm.rtbCustID, "ACME FIRE DEPT")
         Type(Frm.rtbDMRUnitID, "1234567")
         Type(Frm.rtbPw, "SECRET1")
         Type(Frm.rtbFinger, "ABC")
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal("ACME FIRE DEPT", Ascii(After, EE_EECust, 35))
         Assert.Equal(1234567, After(EE_SUID) * 65536 + After(EE_SUID + 1) * 256 + After(EE_SUID + 2))
         Assert.Equal("SECRET1", Ascii(After, EE_Password, 8))
@@ -153,9 +98,9 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub RadioOperationIsSavedAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         ShowPage(1, Frm.pnlRadioOperation)
-        Dim Before() As Byte = SaveImage()
+        Dim Before() As Byte = SaveFile()
         Dim AlwaysOn As Boolean = Not Frm.chkAlwaysOn.Checked
 
         Type(Frm.rtbTXTimeOut, "90")
@@ -172,7 +117,7 @@ Public Class RadioTabTests
         If Not Frm.chkFixedMicGain.Checked Then Click(Frm.chkFixedMicGain)
         Type(Frm.rtbFixedMicGain, "40")
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal(90, After(EE_EETot))
         Assert.Equal(15, After(EE_DMR_CallbackTime))
         Assert.Equal(40, After(EE_CallToneDuration))
@@ -199,7 +144,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub P2ButtonFunctionsAreSavedAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         ShowPage(2, Frm.pnlP2Button)
         For Each Box As CheckBox In {Frm.chkP2Scan, Frm.chkP2Monitor, Frm.chkP2SendCallTone, Frm.chkP2LastChCall, Frm.chkP2Weather, Frm.chkDecodeReset,
                                      Frm.chkP2_DMR_Contact_1, Frm.chkP2_DMR_Contact_2, Frm.chkP2_Analog_Control_1, Frm.chkP2_Analog_Control_2}
@@ -215,7 +160,7 @@ Public Class RadioTabTests
         Click(Frm.chkP2_Analog_Control_2)
         Frm.cmbP2_Analog_Control_2.SelectedIndex = 4
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal(1 + 8 + 64 + 128, After(EE_P2_Button))
         Assert.Equal(1, After(EE_P2_Button + 1))
         Assert.Equal(0, After(EE_P2_AnalogC1))
@@ -235,7 +180,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub SelcallTableIsSavedAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         ShowPage(3, Frm.pnlSelcall)
         Dim Standard5 As String = (Selcall_ZVEI_1(5) / 10).ToString
 
@@ -249,7 +194,7 @@ Public Class RadioTabTests
         Assert.Equal(Standard5, Frm.rtbIDCode_5.Text)
         Type(Frm.rtbIDCode_5, "1234.5")
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal(16, After(1824))                          ' EE_Selcall_Start_Dly, 1/32 s
         Assert.Equal(CInt(Selcall_ZVEI_1(15)), After(1825))    ' EE_Selcall_On_Time
 
@@ -262,9 +207,9 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub DoorComIsSavedAndReopenedOnRModels()
-        LoadModel(R177DMR)
+        ChooseModel(R177DMR)
         ShowPage(4, Frm.pnlDoorCom)
-        Dim Before() As Byte = SaveImage()
+        Dim Before() As Byte = SaveFile()
         Dim Lock As Boolean = Not Frm.chkManagerLO.Checked
 
         Click(Frm.chkManagerLO)
@@ -274,7 +219,7 @@ Public Class RadioTabTests
         Type(Frm.rtb_InactivityTime, "30")
         Type(Frm.rtbToneDel, "1000")
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal(4, After(EE_Doorcom_Flag) And &HC)
         Assert.Equal(30, After(EE_Doorcom_InactivityTime))
         Assert.Equal(32, After(EE_Doorcom_TurnOffToneDel))
@@ -290,9 +235,9 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub WeatherIsSavedAndReopenedOnVhfModels()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         ShowPage(4, Frm.pnlWeather)
-        Dim Before() As Byte = SaveImage()
+        Dim Before() As Byte = SaveFile()
         Dim Scan As Boolean = Not Frm.chkWXScan.Checked
         Dim Alert As Boolean = Not Frm.chkWxAlert.Checked
 
@@ -301,7 +246,7 @@ Public Class RadioTabTests
         Frm.cmbWxFreq.SelectedIndex = 0                       ' "#1 162.400"
         Assert.Equal(1, RadioData.UserPrefs.WXCHAN)
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.All(Changed(Before, After), Sub(a) Assert.InRange(a, EE_EFlag0, EE_EFlag3))
         Assert.NotEmpty(Changed(Before, After))
 
@@ -319,7 +264,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub DmrContactIsCheckedSavedCancelledAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpDMRContacts
         PickRow(Frm.dgvDMRContacts, 4)
         Dim OldType As Byte = RadioData.UserPrefs.Contact_ListType(4)
@@ -345,7 +290,7 @@ Public Class RadioTabTests
         Assert.Equal(1, Frm.cmbCont_CallType.SelectedIndex)
         Assert.Equal("4321", Frm.rtbContCode.Text)
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Dim Rec As Integer = EE_Contact_ListName + 12 * 4
         Assert.Equal("FIRE", Ascii(After, Rec, 8))
         Assert.Equal(1, After(Rec + EE_Off_Contact_List_Type))
@@ -366,7 +311,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub AnalogContactIsCheckedSavedCancelledAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpAnalogContacts
 
         ' a DTMF control
@@ -399,7 +344,7 @@ Public Class RadioTabTests
         Assert.Equal("SIREN", Frm.rtbEditAnalogCntlName.Text)
         Assert.Equal(2, Frm.cmbEditAnalogCntlType.SelectedIndex)
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Dim Rec As Integer = EE_ControlName + 16 * 2
         Assert.Equal("GATE", Ascii(After, Rec, 8))
         Assert.Equal(4, After(Rec + EE_Off_ControlEnType))
@@ -432,7 +377,7 @@ Public Class RadioTabTests
 
     <Fact>
     Public Sub ScanIsSavedAndReopened()
-        LoadModel(LANRERO177DMR)
+        ChooseModel(LANRERO177DMR)
         Frm.TabControl_Main.SelectedTab = Frm.tpScan
         For Each Box As CheckBox In {Frm.chkScanLstEn1, Frm.chkScanLstEn2, Frm.chkScanLstEn3, Frm.chkScanLstEn17}
             If Box.Checked Then Click(Box)
@@ -450,7 +395,7 @@ Public Class RadioTabTests
         TypeEnter(Frm.rtbScan_2, "1.5")
         TypeEnter(Frm.rtbResDelAftTx, "3")
 
-        Dim After() As Byte = SaveImage()
+        Dim After() As Byte = SaveFile()
         Assert.Equal(Others + 3, After(EE_ScanListLen))
         Dim List As Integer = After(EE_ScanList) * 65536 + After(EE_ScanList + 1) * 256 + After(EE_ScanList + 2)
         Assert.Equal(&H10005, List And &H10007)

@@ -8,26 +8,10 @@ Public Class ServiceTests
 
     '--- the program's form, shown and connected to the stand-in
     Private Shared Function ConnectedForm() As frmMain
-        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
-        Form.Show()
-        Assert.True(WaitFor(Function() Form.lblComStatus.Text = "Connected"))
-        Return Form
+        ShowForm()
+        Assert.True(WaitFor(Function() Frm.lblComStatus.Text = "Connected"))
+        Return Frm
     End Function
-
-    '--- lets the form work until Done, at most 10 s
-    Private Shared Function WaitFor(ByVal Done As Func(Of Boolean)) As Boolean
-        Dim Start As Date = Now
-        Do Until Done() Or (Now - Start).TotalSeconds > 10
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return Done()
-    End Function
-
-    '--- raises a control's event the way a user would (OnScroll, OnKeyDown, OnKeyPress)
-    Private Shared Sub Raise(ByVal Target As Control, ByVal OnEvent As String, ByVal e As EventArgs)
-        Target.GetType().GetMethod(OnEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Target, {e})
-    End Sub
 
     '--- one slider step to the right, as a click on its arrow
     Private Shared Sub StepRight(ByVal Bar As HScrollBar)

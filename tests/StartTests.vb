@@ -6,9 +6,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainFormOpensWithModelList()
-        Dim Form As frmMain = Global.LANRADOR.My.MyProject.Forms.frmMain
-        Form.Show()
-        Application.DoEvents()
+        Dim Form As frmMain = ShowForm()
         Assert.Equal(9, Form.cmbType.Items.Count)
         Assert.Equal("select model or read radio", Form.cmbType.Items(8))
         Assert.Equal(LANRERO177DMR_STR, Form.cmbType.Items(0))
