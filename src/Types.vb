@@ -382,11 +382,17 @@ Namespace Types
 
         '---------------------------------------------------------------------------
         ' Name: Initialize
-        ' Abstract: allocates every array with its bounds, every string ""
+        ' Abstract: clears every record, allocates every array with its bounds,
+        '           every string ""
         '---------------------------------------------------------------------------
         Public Shared Sub Initialize()
             Dim i As Integer
             Dim n As Integer = MaxChanStruct
+            UserPrefs = Nothing
+            ScanInfo = Nothing
+            IDCodeTable = Nothing
+            ReadOnlys = Nothing
+            Hidden = Nothing
             With UserPrefs
                 .EECust = ""
                 .ChanName = New String(n) {}

@@ -17,10 +17,6 @@ Public Class RadioTabTests
         Closer.Stop()
         Closer.Dispose()
         ' the data as at start, for the tests that follow
-        RadioData.UserPrefs = Nothing
-        RadioData.ScanInfo = Nothing
-        RadioData.IDCodeTable = Nothing
-        RadioData.Hidden = Nothing
         RadioData.Initialize()
         Assert.Empty(Boxes)
     End Sub
