@@ -490,9 +490,12 @@ Partial Public Class frmMain
     End Sub
 
     '--- Mono never raises DataReceived, so while the terminal is open this timer raises the same handler
-    Private WithEvents TerminalPoll As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+    Private WithEvents TerminalPoll As New System.Windows.Forms.Timer With {.Interval = 50}
+    Private Sub mradioTerminal_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mradioTerminal.CheckedChanged
+        TerminalPoll.Enabled = mradioTerminal.Checked
+    End Sub
     Private Sub TerminalPoll_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TerminalPoll.Tick
-        If mradioTerminal.Checked AndAlso SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
+        If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
     End Sub
 
     Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
