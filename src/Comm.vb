@@ -671,12 +671,14 @@ Module Comm
 
     '---------------------------------------------------------------------------------------
     '--- The radio's password is the 8 bytes at EE_Password; blank means none. Otherwise the
-    '--- user must give it (or BD_PW); the last one given is kept in LastPW.
+    '--- user must give it (or BD_PW); the last one given is kept in LastPW. A refused radio
+    '--- leaves inbuf as it was.
     '---------------------------------------------------------------------------------------
     Public Function CheckPassword() As Boolean
         Dim PW As String
         Dim Entered As String
-        If Not ListenForAllData() Then Return False
+        Dim Kept() As Byte = inbuf
+        If Not ListenForAllData() Then inbuf = Kept : Return False
         PW = Trim(ImgGetText(inbuf, EE_Password, 8))
         PWPPassed = (PW = "" Or PW = LastPW)
         If Not PWPPassed Then
@@ -684,6 +686,7 @@ Module Comm
             PWPPassed = (Entered = PW Or Entered = BD_PW)
             If PWPPassed Then LastPW = Entered
         End If
+        If Not PWPPassed Then inbuf = Kept
         Return PWPPassed
     End Function
 

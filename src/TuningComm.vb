@@ -161,7 +161,7 @@ Module TuningComm
         currAlignmentData.DMR_Voice_dev = Comm.inbuf(RESETALIGN.DMR_Voice_dev)
         currAlignmentData.DMR_HANGTIME = Comm.inbuf(RESETALIGN.DMR_HANGTIME)
         RadioData.UserPrefs.TwoToneEnStartDel = Comm.inbuf(RESETALIGN.TWOTONEENSTRDEL)
-        currAlignmentData.DigN_DEV = Comm.inbuf(ALIGNVAL.DMR_Voice_dev)
+        currAlignmentData.DigN_DEV = Comm.inbuf(RESETALIGN.DMR_Voice_dev)
         Return True
     End Function
 

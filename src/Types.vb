@@ -305,11 +305,12 @@ Namespace Types
         End Function
 
         '---------------------------------------------------------------------------
-        ' MHz number -> text of the frequency boxes (rounded to 5 decimals first so
-        ' Single table values print cleanly)
+        ' MHz number -> text of the frequency boxes (rounded to 50 Hz first: a Single
+        ' table value lies within 16 Hz of its frequency, and 2.5 and 6.25 kHz steps
+        ' are whole multiples of 50 Hz)
         '---------------------------------------------------------------------------
         Public Function FormatFreq(ByVal FreqMHz As Double) As String
-            Return Format(Math.Round(FreqMHz, 5), "###.000000")
+            Return Format(Math.Round(FreqMHz * 20000) / 20000, "###.000000")
         End Function
 
         '---------------------------------------------------------------------------

@@ -88,6 +88,7 @@ Partial Public Class frmMain
                 ResetStatusBar()
                 Me.Cursor = Cursors.Default
                 Me.Refresh()
+                Reading = False
                 Exit Function
             End If
             If Not (ModelProperties()) Then

@@ -134,6 +134,7 @@ Partial Public Class frmMain
         Dim FirmBak As Byte
         Dim VCO As Single
         Dim i As Integer = 0
+        Dim ChanType As Integer = cbChanType.SelectedIndex
         If Comm.ListenForModel(FirmBak, ModelName, VCO, i) = False Then
             Beep()
             MsgBox("Radio is not detected!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "No Radio!")
@@ -143,7 +144,9 @@ Partial Public Class frmMain
             EnableMenus("")
             Exit Sub
         End If
+        ' ModelProperties refills the channel-type list; the channel page keeps its type.
         ModelProperties()
+        cbChanType.SelectedIndex = ChanType
         Reading = False
         Flashing_Firmware.UpgradeDsPIC33F("")
         Comm.ResetStatusBar()
@@ -158,6 +161,7 @@ Partial Public Class frmMain
         Dim FirmBak As Byte
         Dim VCO As Single
         Dim i As Integer = 0
+        Dim ChanType As Integer = cbChanType.SelectedIndex
         If Comm.ListenForModel(FirmBak, ModelName, VCO, i) = False Then
             Beep()
             MsgBox("Radio is not detected!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "No Radio!")
@@ -165,7 +169,11 @@ Partial Public Class frmMain
             Me.Show()
             Exit Sub
         End If
+        ' As in tsmDMR_Firmware_Click, the channel page keeps its type.
+        Reading = True
         ModelProperties()
+        cbChanType.SelectedIndex = ChanType
+        Reading = False
         DiskLayer.GetFirmwareFile()
         Comm.ResetStatusBar()
         EnableMenus("")

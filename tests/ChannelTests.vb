@@ -123,7 +123,7 @@ Public Class ChannelTests
         Dim Bcd As Byte = BinToBcd(UHF_Freq_Table(1))
         Assert.Equal(New Byte() {0, Bcd, 0, Bcd}, New Byte() {Image(a + EE_Off_RX_Freq), Image(a + EE_Off_RX_Freq + 1), Image(a + EE_Off_TX_Freq), Image(a + EE_Off_TX_Freq + 1)})
         Assert.Equal(2, Frm.cmbFrqTable.SelectedIndex)
-        Assert.Equal(FormatFreq(RadioData.FreqTable(1)), Frm.rtbRxFreq.Text)
+        Assert.Equal("462.575000", Frm.rtbRxFreq.Text)
         Assert.Equal(Frm.rtbRxFreq.Text, Frm.rtbTxFreq.Text)
     End Sub
 

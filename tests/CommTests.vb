@@ -50,7 +50,11 @@ Public Class CommTests
             LastPW = ""
             Poke(EE_Password, "4321" & New String(ChrW(0), 4))
             Radio.Answers.Enqueue("1234")
+            Dim Kept() As Byte = CType(Comm.inbuf.Clone(), Byte())
             Assert.False(Frm.ReadRadio())
+            '--- a refused read leaves nothing behind: later edits count, the image is the old one
+            Assert.False(Reading)
+            Assert.Equal(Kept, Comm.inbuf)
             Radio.Answers.Enqueue("4321")
             Assert.True(Frm.ReadRadio())
             Assert.Equal({"Password", "Password"}, Radio.Seen)

@@ -28,6 +28,8 @@ Public Class ServiceTests
         Using Radio As New RadioFixture
             Dim Form As frmMain = ConnectedForm()
             LastPW = ""
+            '--- a live DMR voice deviation that differs from its factory copy
+            TuningComm.SendCommandToRadio(cmd_Write & formattedHexint(ALIGNVAL.DMR_Voice_dev, 4) & formattedHex(Memory()(RESETALIGN.DMR_Voice_dev) Xor 1) & vbCr, 4, Comm.Echo)
             Form.mEdit_Click(Form.tmsTuneRadio, EventArgs.Empty)
             Assert.True(Form.pnlTune.Visible)
             '--- per page: its button, Tune, Save, slider, the text box tuned and its address
@@ -60,6 +62,7 @@ Public Class ServiceTests
                 Assert.Equal(Memory()(Addresses(p) + 32), Memory()(Addresses(p)))
                 Assert.Equal(CByte(Val(Boxes(p).Text)), Memory()(Addresses(p)))
             Next
+            Assert.Equal(Memory()(RESETALIGN.DMR_Voice_dev), Memory()(ALIGNVAL.DMR_Voice_dev))
             Form.cmdExit.PerformClick()
             Assert.False(Form.pnlTune.Visible)
             Assert.False(Form.tmsTuneRadio.Checked)
@@ -110,6 +113,24 @@ Public Class ServiceTests
                     Next
                 End If
             Next
+        End Using
+    End Sub
+
+    '--- both upgrades, their file dialogs cancelled, leave the loaded channel page as it was
+    <Fact>
+    Public Sub CancelledUpgradesLeaveTheChannelPageAsItWas()
+        Using Radio As New RadioFixture
+            Dim Form As frmMain = ConnectedForm()
+            OpenFile(DefaultFile(LANRERO177DMR))
+            Form.cbChanType.SelectedIndex = 1
+            Dim Cancel As Timer = Watch(Sub(F) If F.CancelButton IsNot Nothing Then F.CancelButton.PerformClick())
+            Handler("tsmDMR_Firmware_Click", Form.tsmDMR_Firmware)
+            Handler("tsmradioFirmware_Click", Form.tsmradioFirmware)
+            Cancel.Stop()
+            Assert.Equal("Analog", Form.cbChanType.Text)
+            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(1).Cells(0)
+            Handler("dgvChSelect_Click", Form.dgvChSelect)
+            Assert.Equal(1, CInt(RadioData.UserPrefs.TypeFlag(0)))
         End Using
     End Sub
 
