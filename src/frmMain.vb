@@ -77,7 +77,7 @@ Partial Public Class frmMain
     ''' code it runs must reach controls through Invoke.
     ''' </summary>
     Private Thread As System.Threading.Thread
-    Private WM_DEVICECHANGE As Int32
+    Private WM_DEVICECHANGE As Int32 = &H219
 
     'Shell Constants:
     Const SW_SHOWNORMAL As Short = 1

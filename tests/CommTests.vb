@@ -63,6 +63,17 @@ Public Class CommTests
     End Sub
 
     <Fact>
+    Public Sub PulledCableIsNoticedWithoutARadioCommand()
+        Using Radio As New RadioFixture
+            Frm.Show()
+            Assert.True(WaitFor(Function() Frm.lblComStatus.Text = "Connected"))
+            Radio.Unplug()
+            Assert.True(WaitFor(Function() Frm.lblComStatus.Text = "Dis-Connected"))
+            Assert.False(Frm._menuRadio_0.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LostPortIsNoticedAndFoundAgainInBootMode()
         Using Radio As New RadioFixture
             Frm.Show()

@@ -34,11 +34,16 @@ Public Class RadioFixture
                             End Sub)
     End Sub
 
+    '--- the cable is pulled: the stand-in unplugs and ends
+    Public Sub Unplug()
+        Process.Start("kill", CStr(Radio.Id)).WaitForExit()
+        Radio.WaitForExit()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         DialogTimer.Stop()
         Frm.SerialPort1.Close()
-        Process.Start("kill", CStr(Radio.Id)).WaitForExit()
-        Radio.WaitForExit()
+        Unplug()
         Environment.CurrentDirectory = OldDir
         Frm.FindPorts()   'the program notices the cable is gone
         Directory.Delete(RunDir, True)

@@ -3,7 +3,7 @@
 ' It answers the two queries DetectUSB.FindPorts and frmMain.FindPorts3 make, from the USB devices
 ' the radio stand-in has plugged in: the file usb-devices.txt in the current directory, one device a
 ' line, "<PnP DeviceID>|<Name>", e.g. "USB\VID_0425&PID_041C\LR000001|USB Serial Device (COM7)".
-' No file = no devices.
+' No file = no devices. A change of the file is broadcast to the program's forms (DeviceChange.vb).
 '---------------------------------------------------------------------------------------------------
 
 '---
@@ -14,6 +14,7 @@ Public Class ManagementObjectSearcher
 
     Public Sub New(ByVal queryString As String)
         mQuery = queryString
+        DeviceChange.Start()
     End Sub
 
     Public Function [Get]() As ManagementObjectCollection
