@@ -1,7 +1,8 @@
 #!/bin/bash
 # The README's start command: builds the program and the stand-ins, starts Xvfb when no display is
 # set, starts the radio stand-in in run/ and then the program under Mono with its working directory
-# run/. Arguments go to the program (/f shows the factory button). When the program exits, the
+# run/. Arguments go to the program (/f shows the factory button); RADIO_FWREV=50.02 passes that
+# firmware revision on to the radio stand-in (50.01 when unset). When the program exits, the
 # radio stand-in (and an Xvfb started here) is stopped.
 set -e
 source "$(dirname "${BASH_SOURCE[0]}")/env.sh"
@@ -24,7 +25,7 @@ fi
 
 cd run
 if [ -f ../stubs/Radio/bin/Debug/net48/Radio.exe ]; then
-    mono ../stubs/Radio/bin/Debug/net48/Radio.exe ../src/bin/Debug/net48 &
+    RADIO_FWREV="${RADIO_FWREV:-50.01}" mono ../stubs/Radio/bin/Debug/net48/Radio.exe ../src/bin/Debug/net48 &
     PIDS="$! $PIDS"
 fi
 mono ../src/bin/Debug/net48/LANRADOR.exe "$@"

@@ -15,11 +15,14 @@ Public Class RadioFixture
     Private OldDir As String = Environment.CurrentDirectory
     Private DialogTimer As Timer
 
-    Public Sub New()
+    '--- FwRev: the radio's firmware revision (RADIO_FWREV), 50.01 when not given
+    Public Sub New(Optional ByVal FwRev As String = "")
         Dim Bin As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
         Dim Exe As String = Path.GetFullPath(Path.Combine(Bin, "..", "..", "..", "..", "stubs", "Radio", "bin", "Debug", "net48", "Radio.exe"))
+        Dim Start As New ProcessStartInfo("mono", """" & Exe & """ """ & Bin & """") With {.WorkingDirectory = RunDir, .UseShellExecute = False, .RedirectStandardOutput = True}
+        Start.EnvironmentVariables("RADIO_FWREV") = FwRev
         Directory.CreateDirectory(RunDir)
-        Radio = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ """ & Bin & """") With {.WorkingDirectory = RunDir, .UseShellExecute = False, .RedirectStandardOutput = True})
+        Radio = Process.Start(Start)
         Do Until File.Exists(Path.Combine(RunDir, "usb-devices.txt")) Or Radio.HasExited
             Threading.Thread.Sleep(50)
         Loop

@@ -122,6 +122,9 @@ Public Class ServiceTests
         Using Radio As New RadioFixture
             Dim Form As frmMain = ConnectedForm()
             OpenFile(DefaultFile(LANRERO177DMR))
+            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
+            Handler("dgvChSelect_Click", Form.dgvChSelect)
+            Handler("cbChanType_MouseDown", Form.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Form.cbChanType.SelectedIndex = 1
             Dim Cancel As Timer = Watch(Sub(F) If F.CancelButton IsNot Nothing Then F.CancelButton.PerformClick())
             Handler("tsmDMR_Firmware_Click", Form.tsmDMR_Firmware)
@@ -131,6 +134,8 @@ Public Class ServiceTests
             Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(1).Cells(0)
             Handler("dgvChSelect_Click", Form.dgvChSelect)
             Assert.Equal(1, CInt(RadioData.UserPrefs.TypeFlag(0)))
+            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
+            Handler("dgvChSelect_Click", Form.dgvChSelect)
         End Using
     End Sub
 

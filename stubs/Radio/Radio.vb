@@ -9,14 +9,15 @@
 '--- Files in the working directory: radio-memory.bin (the 2048-byte memory, saved after each
 '--- write; a new one starts from <Model>_default.rdf), flash-main.bin and flash-dmr.bin
 '--- (what the bootloaders flashed).
-'--- Start in run/: mono Radio.exe <folder of LANRADOR.exe> [<Model>, LANRERO-177DMR]
+'--- Start in run/: mono Radio.exe <folder of LANRADOR.exe> [<Model>, LANRERO-177DMR]; the
+'--- environment variable RADIO_FWREV sets its firmware revision (50.01 when unset).
 '--- SIGTERM or SIGINT unplugs it and ends it.
 '---------------------------------------------------------------------------------------
 Module Radio
 
     Const DeviceLine As String = "USB\VID_0425&PID_041C\LR000001|USB Serial Device (COM7)"
     Const RadioType As String = "50"        'answer to *01: type, model info, fwrev x 100
-    Const FwRev As String = "5001"
+    Dim FwRev As String = "5001"            '50.01, or the revision RADIO_FWREV gives (e.g. 50.02)
     Const DmrFwRev As String = "0101"       'answer to *67: DMR board fwrev x 100
     Const EE_EERADMOD As Integer = 1712
     Const RdfBufOffset As Integer = 55      'Radio2DataType: FileID 10, RadioType 1, ModelName 25, fwrev 4, Future 13, BufLen 2
@@ -37,6 +38,7 @@ Module Radio
     Sub Main(ByVal args() As String)
         Dim Model As String = "LANRERO-177DMR"
         If args.Length > 1 Then Model = args(1)
+        If Environment.GetEnvironmentVariable("RADIO_FWREV") <> "" Then FwRev = Format(CInt(Val(Environment.GetEnvironmentVariable("RADIO_FWREV")) * 100), "0000")
         If File.Exists("radio-memory.bin") Then
             Memory = File.ReadAllBytes("radio-memory.bin")
         Else
