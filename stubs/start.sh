@@ -25,7 +25,7 @@ fi
 
 cd run
 if [ -f ../stubs/Radio/bin/Debug/net48/Radio.exe ]; then
-    RADIO_FWREV="${RADIO_FWREV:-50.01}" mono ../stubs/Radio/bin/Debug/net48/Radio.exe ../src/bin/Debug/net48 &
+    mono ../stubs/Radio/bin/Debug/net48/Radio.exe ../src/bin/Debug/net48 &
     PIDS="$! $PIDS"
 fi
 mono ../src/bin/Debug/net48/LANRADOR.exe "$@"

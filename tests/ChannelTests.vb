@@ -44,18 +44,6 @@ Public Class ChannelTests
         Return EE_ChanStart + CHAN_LEN * Chan + Offset
     End Function
 
-    '--- a click on a row of the channel grid
-    Private Sub SelectChannel(ByVal Row As Integer)
-        Frm.dgvChSelect.CurrentCell = Frm.dgvChSelect.Rows(Row).Cells(0)
-        Handler("dgvChSelect_Click", Frm.dgvChSelect)
-    End Sub
-
-    '--- the user picks a channel type from the list
-    Private Sub ChangeType(ByVal Index As Integer)
-        Handler("cbChanType_MouseDown", Frm.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Frm.cbChanType.SelectedIndex = Index
-    End Sub
-
     '--- DMR contacts as the DMR Contacts tab leaves them: Group 1 and 5, Individual 2 and 20
     Private Sub SetContacts()
         With RadioData.UserPrefs

@@ -4,23 +4,13 @@
 '---------------------------------------------------------------------------------------
 Public Class CommTests
 
-    '--- writes Text into the radio's memory at Address with the link's own *02 write
-    Private Sub Poke(ByVal Address As Integer, ByVal Text As String)
-        Dim Cmd As String = cmd_Write & formattedHexint(Address, 4)
-        For Each c As Char In Text
-            Cmd = Cmd & formattedHex(AscW(c), 2)
-        Next
-        TuningComm.SendCommandToRadio(Cmd & vbCr, 4, Comm.Echo)
-        Assert.Equal("OK", Right(Comm.Echo, 2))
-    End Sub
-
 
     <Fact>
     Public Sub ReadFillsTheFormFromTheRadiosMemory()
         Using Radio As New RadioFixture
             Frm.Show()
             LastPW = ""
-            Poke(EE_ChanStart + EE_Off_ChanName, "RADIOCH1")
+            Radio.Poke(EE_ChanStart + EE_Off_ChanName, "RADIOCH1")
             Assert.True(Frm.ReadRadio())
             Assert.Equal("RADIOCH1", RadioData.UserPrefs.ChanName(0))
             Assert.Equal("RADIOCH1", Frm.dgvChSelect.Rows(0).Cells(0).Value)
@@ -52,10 +42,8 @@ Public Class CommTests
             LastPW = ""
             Assert.True(Frm.ReadRadio())
             RadioData.UserPrefs.Contact_ListName(0) = "Ops" : RadioData.UserPrefs.Contact_ListType(0) = 1 : RadioData.UserPrefs.Contact_ListCode(0) = 10
-            Frm.dgvChSelect.CurrentCell = Frm.dgvChSelect.Rows(0).Cells(0)
-            Handler("dgvChSelect_Click", Frm.dgvChSelect)
-            Handler("cbChanType_MouseDown", Frm.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-            Frm.cbChanType.SelectedIndex = 3
+            SelectChannel(0)
+            ChangeType(3)
             TypeEnter(Frm.rtbRxFreq, "151.5")
             TypeEnter(Frm.rtbTxFreq, "151.6")
             Frm.cmbRX_ColorCode.SelectedIndex = 3
@@ -74,7 +62,7 @@ Public Class CommTests
                           Memory(a + EE_Off_DMR_Prim_TX_Contact + 1), Memory(a + EE_Off_DMR_Prim_TX_Contact + 2)})
             RadioData.Initialize()
             Assert.True(Frm.ReadRadio())
-            Handler("dgvChSelect_Click", Frm.dgvChSelect)
+            SelectChannel(0)
             Assert.Equal({"Mixed Mode", "151.500000", "151.600000", "3", "6", "Slot 2", "Ops Group Call", "20"},
                          {Frm.cbChanType.Text, Frm.rtbRxFreq.Text, Frm.rtbTxFreq.Text, Frm.cmbRX_ColorCode.Text, Frm.cmbTX_ColorCode.Text, Frm.cmbSlotSelection.Text, Frm.cmbDMR_TX_Prim_Contact.Text, Frm.rtbMixedChanHangTime.Text})
             Assert.True(Frm.rbMixedChanTX_ModeDMR.Checked)
@@ -87,7 +75,7 @@ Public Class CommTests
         Using Radio As New RadioFixture
             Frm.Show()
             LastPW = ""
-            Poke(EE_Password, "4321" & New String(ChrW(0), 4))
+            Radio.Poke(EE_Password, "4321" & New String(ChrW(0), 4))
             Radio.Answers.Enqueue("1234")
             Dim Kept() As Byte = CType(Comm.inbuf.Clone(), Byte())
             Assert.False(Frm.ReadRadio())

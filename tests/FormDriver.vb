@@ -71,6 +71,18 @@ Public Module FormDriver
         Ctl.GetType().GetMethod(OnName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {Args.GetType()}, Nothing).Invoke(Ctl, {Args})
     End Sub
 
+    '--- a click on a row of the channel grid
+    Public Sub SelectChannel(ByVal Row As Integer)
+        Frm.dgvChSelect.CurrentCell = Frm.dgvChSelect.Rows(Row).Cells(0)
+        Handler("dgvChSelect_Click", Frm.dgvChSelect)
+    End Sub
+
+    '--- the user picks a channel type from the list
+    Public Sub ChangeType(ByVal Index As Integer)
+        Handler("cbChanType_MouseDown", Frm.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Frm.cbChanType.SelectedIndex = Index
+    End Sub
+
     '--- the user types Text into a box and presses Enter
     Public Sub TypeEnter(ByVal Box As RichTextBox, ByVal Text As String)
         Raise(Box, "OnEnter", EventArgs.Empty)

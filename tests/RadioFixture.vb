@@ -37,6 +37,16 @@ Public Class RadioFixture
                             End Sub)
     End Sub
 
+    '--- writes Text into the radio's memory at Address with the link's own *02 write
+    Public Sub Poke(ByVal Address As Integer, ByVal Text As String)
+        Dim Cmd As String = cmd_Write & formattedHexint(Address, 4)
+        For Each c As Char In Text
+            Cmd = Cmd & formattedHex(AscW(c), 2)
+        Next
+        TuningComm.SendCommandToRadio(Cmd & vbCr, 4, Comm.Echo)
+        Assert.Equal("OK", Right(Comm.Echo, 2))
+    End Sub
+
     '--- the cable is pulled: the stand-in unplugs and ends
     Public Sub Unplug()
         Process.Start("kill", CStr(Radio.Id)).WaitForExit()

@@ -29,7 +29,7 @@ Public Class ServiceTests
             Dim Form As frmMain = ConnectedForm()
             LastPW = ""
             '--- a live DMR voice deviation that differs from its factory copy
-            TuningComm.SendCommandToRadio(cmd_Write & formattedHexint(ALIGNVAL.DMR_Voice_dev, 4) & formattedHex(Memory()(RESETALIGN.DMR_Voice_dev) Xor 1) & vbCr, 4, Comm.Echo)
+            Radio.Poke(ALIGNVAL.DMR_Voice_dev, ChrW(Memory()(RESETALIGN.DMR_Voice_dev) Xor 1))
             Form.mEdit_Click(Form.tmsTuneRadio, EventArgs.Empty)
             Assert.True(Form.pnlTune.Visible)
             '--- per page: its button, Tune, Save, slider, the text box tuned and its address
@@ -122,20 +122,16 @@ Public Class ServiceTests
         Using Radio As New RadioFixture
             Dim Form As frmMain = ConnectedForm()
             OpenFile(DefaultFile(LANRERO177DMR))
-            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
-            Handler("dgvChSelect_Click", Form.dgvChSelect)
-            Handler("cbChanType_MouseDown", Form.cbChanType, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-            Form.cbChanType.SelectedIndex = 1
+            SelectChannel(0)
+            ChangeType(1)
             Dim Cancel As Timer = Watch(Sub(F) If F.CancelButton IsNot Nothing Then F.CancelButton.PerformClick())
             Handler("tsmDMR_Firmware_Click", Form.tsmDMR_Firmware)
             Handler("tsmradioFirmware_Click", Form.tsmradioFirmware)
             Cancel.Stop()
             Assert.Equal("Analog", Form.cbChanType.Text)
-            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(1).Cells(0)
-            Handler("dgvChSelect_Click", Form.dgvChSelect)
+            SelectChannel(1)
             Assert.Equal(1, CInt(RadioData.UserPrefs.TypeFlag(0)))
-            Form.dgvChSelect.CurrentCell = Form.dgvChSelect.Rows(0).Cells(0)
-            Handler("dgvChSelect_Click", Form.dgvChSelect)
+            SelectChannel(0)
         End Using
     End Sub
 

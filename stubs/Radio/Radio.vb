@@ -38,7 +38,8 @@ Module Radio
     Sub Main(ByVal args() As String)
         Dim Model As String = "LANRERO-177DMR"
         If args.Length > 1 Then Model = args(1)
-        If Environment.GetEnvironmentVariable("RADIO_FWREV") <> "" Then FwRev = Format(CInt(Val(Environment.GetEnvironmentVariable("RADIO_FWREV")) * 100), "0000")
+        Dim Rev As String = Environment.GetEnvironmentVariable("RADIO_FWREV")
+        If Rev <> "" Then FwRev = Format(CInt(Val(Rev) * 100), "0000")
         If File.Exists("radio-memory.bin") Then
             Memory = File.ReadAllBytes("radio-memory.bin")
         Else
