@@ -28,6 +28,7 @@ Public Class DetectUSB
         ' not-found return paths.
         Searching4Com = True
         collection = searcher.Get()
+        Try
         For Each queryObj As Management.ManagementObject In collection
             Dependents = queryObj.Properties("Dependent").Value.ToString
             DeviceIDValue = """"
@@ -38,9 +39,11 @@ Public Class DetectUSB
             DeviceIDParts = Split(Dependents, "=")
             DeviceIDValue = DeviceIDParts(1)
             If InStr(DeviceIDValue, "VID_0425&PID_041C") Then
+                searcher.Dispose()
                 searcher = New Management.ManagementObjectSearcher("Select * From Win32_PnPEntity Where DeviceID = '" & DeviceIDValue & "'")
 
                 PnPEntitycollection = searcher.Get()
+                Using PnPEntitycollection
                 For Each queryobject2 As Management.ManagementObject In PnPEntitycollection
 
                     DeviceName = queryobject2("Name").ToString()
@@ -60,9 +63,14 @@ Public Class DetectUSB
                     End If
 
                 Next
+                End Using
             End If
 
         Next
+        Finally
+            collection.Dispose()
+            searcher.Dispose()
+        End Try
 
         Searching4Com = False
 

@@ -10,6 +10,8 @@
 ' A WQL query; Get() answers it from usb-devices.txt.
 '---
 Public Class ManagementObjectSearcher
+    Implements IDisposable
+
     Private ReadOnly mQuery As String
 
     Public Sub New(ByVal queryString As String)
@@ -52,6 +54,10 @@ Public Class ManagementObjectSearcher
         Return New ManagementObjectCollection(Found)
     End Function
 
+    ' Holds no WMI handle: nothing to release.
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+
     '---
     ' The lines of usb-devices.txt; none while the file is absent (or being replaced).
     '---
@@ -68,7 +74,7 @@ End Class
 ' The objects a query found.
 '---
 Public Class ManagementObjectCollection
-    Implements IEnumerable
+    Implements IEnumerable, IDisposable
 
     Private ReadOnly mObjects As List(Of ManagementObject)
 
@@ -79,6 +85,10 @@ Public Class ManagementObjectCollection
     Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
         Return mObjects.GetEnumerator()
     End Function
+
+    ' Holds no WMI enumerator: nothing to release.
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 End Class
 
 '---
