@@ -78,6 +78,7 @@ Module Flashing_Firmware
                     ' checksum.
                     CByteCount = hex2num(Mid(tBuf, 3, 2)) - 4   '' Eliminate the 4 byte address
                     Address = hex2num(UCase(Mid(tBuf, 5, 6)))
+                    SrecStart = Address
                     ' Chk starts as the count byte plus the three address bytes; each data
                     ' byte is added as it is read.
                     Chk = hex2num(Mid(tBuf, 3, 2)) + hex2num(Mid(tBuf, 5, 2)) + hex2num(Mid(tBuf, 7, 2)) + hex2num(Mid(tBuf, 9, 2))
@@ -108,6 +109,7 @@ Module Flashing_Firmware
                     ' = 0.
                     Chk = (Chk + value + 1) And 255
                     If Chk <> 0 Then
+                        sr.Close()
                         MsgBox("Failed Checksum at line =" & Str(LineCount) & ". Address =0x" & Hex(SrecStart))
                         GoTo ExitLoop
                     End If
@@ -142,6 +144,7 @@ Module Flashing_Firmware
                         value = hex2num(stBuf)
                         Chk = (Chk + value + 1) And 255
                         If Chk <> 0 Then
+                            sr.Close()
                             MsgBox("Failed Checksum at line =" & Str(LineCount) & ". Address =0x" & Hex(SrecStart))
                             GoTo ExitLoop
                         End If
@@ -712,6 +715,9 @@ errorexit:
             ' contains "1" anywhere.
             If InStr(Echo, "1") = 0 Then
                 MsgBox("Failed to program sector 0x" & Right("00000000" & Hex(address), 8))
+                FileClose(33)
+                If print_debug = True Then FileClose(3)
+                print_debug = False
                 address = address - 1024
                 FailChk = FailChk + 1
                 GoTo short1
@@ -1165,11 +1171,11 @@ errorexit5:
     End Function
 
     ''' <summary>
-    ''' Intel HEX path: fills NXDN_Srec_image rows 0 to 38000 with FF, reads up to 32769 records
+    ''' Intel HEX path: fills every NXDN_Srec_image row with FF, reads up to 32769 records
     ''' after two header lines, and flashes with WriteFlash when the first line matches.
     ''' </summary>
     Sub UpgradeDsPIC33F_old()
-        For FwRowCount As Integer = 0 To 38000
+        For FwRowCount As Integer = 0 To UBound(Globals.NXDN_Srec_image, 1)
             For LowWordB As Integer = 0 To 3 'RowLowWords
                 Globals.NXDN_Srec_image(FwRowCount, LowWordB) = &HFF
 
@@ -1315,7 +1321,7 @@ errorexit5:
             If RadioType = 50 Then
                 If FileMajor = "RADIOTYPE=LANRERO-DMR" Then
                     Using ImageWriter As New StreamWriter(AppDir & "\Srec_image.txt")
-                        For FwRowCount As Integer = 0 To 38000
+                        For FwRowCount As Integer = 0 To UBound(Globals.DMR_Srec_image, 1)
                             For LowWordB As Integer = 0 To 3
                                 Globals.DMR_Srec_image(FwRowCount, LowWordB) = &HFF
                             Next LowWordB

@@ -113,6 +113,8 @@ Public Class ServiceTests
                     Next
                 End If
             Next
+            '--- rows the file leaves out go as erased, up to the last page sent (row 174078)
+            Assert.Equal(Of Byte)(&HFF, Flash((174078 \ 2) * 3))
         End Using
     End Sub
 
