@@ -81,7 +81,7 @@ Module Globals
                                        , "42 QC 171.3", "43 QC 177.3", "44 None", "45 QC 183.5", "46 QC 189.9" _
                                        , "47 QC 196.6", "48 QC 199.5", "49 QC 206.5", "50 QC 229.1", "51 QC 254.1" _
                                        , "DQC 023", "DQC 025", "DQC 026", "DQC 031", "DQC 032", "DQC 036", "DQC 043", "DQC 047" _
-                                       , "DQC 051", "DQC 053", "DQC 054", "DQC 06", "DQC 071", "DQC 072", "DQC 073", "DQC 074" _
+                                       , "DQC 051", "DQC 053", "DQC 054", "DQC 065", "DQC 071", "DQC 072", "DQC 073", "DQC 074" _
                                        , "DQC 114", "DQC 115", "DQC 116", "DQC 122", "DQC 125", "DQC 131", "DQC 132", "DQC 134" _
                                        , "DQC 143", "DQC 145", "DQC 152", "DQC 155", "DQC 156", "DQC 162", "DQC 165", "DQC 172" _
                                        , "DQC 174", "DQC 205", "DQC 212", "DQC 223", "DQC 225", "DQC 226", "DQC 243", "DQC 244" _
@@ -927,7 +927,7 @@ Module Globals
                     Else    ' mindiff < 0
                         If Diff >= 0 Then
                         Else
-                            If Math.Abs(Diff) < Math.Abs(Diff) Then
+                            If Math.Abs(Diff) < Math.Abs(MinDiff) Then
                                 SearchResult = i
                                 MinDiff = Diff
                             End If
