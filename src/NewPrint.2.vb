@@ -486,7 +486,7 @@ Partial Module NewPrint
                 End If
             End If
             '			Close out the Contact List
-            If aa <> "" Then
+            If Trim(aa) <> "" Then
                 ' aa still equals the bare header only when no name was added at all. In that case
                 ' nothing is printed, so an empty TX list produces no line rather than a lone
                 ' header.
@@ -494,7 +494,7 @@ Partial Module NewPrint
                     .AppendText(aa & vbNewLine) '			Close out the Contact List
                 End If
             End If
-            If (UserPrefs.DMR_Flag2(Chan) And 0) <> 0 Then
+            If (UserPrefs.DMR_Flag2(Chan) And &HF) = 0 Then
                 aa = "None"
             Else
                 ' Only the low four bits hold the RX colour code. For example, &H3A And &HF gives
@@ -1145,7 +1145,7 @@ Partial Module NewPrint
                 End If
             End If
 
-            If aa <> "" Then
+            If Trim(aa) <> "" Then
                 ' This is the same rule as for the TX list: a header with no names after it is not
                 ' printed.
                 If aa <> "RX Group List" Then
@@ -1155,7 +1155,7 @@ Partial Module NewPrint
 
             ' Bit &H80 of DMR_Flag0 turns repeater mode on. The time-slot line is printed only
             ' when repeater mode is on.
-            If (UserPrefs.DMR_Flag0(chanselect) And &H80) = &H80 Then
+            If (UserPrefs.DMR_Flag0(Chan) And &H80) = &H80 Then
                 aa = "On"
                 aa = frmMain.chkRepeaterModeEn.Text & Space(27 - Len(frmMain.chkRepeaterModeEn.Text)) & aa
                 ' bb is empty, but the left part is still padded to 50 characters. These lines
@@ -1163,7 +1163,7 @@ Partial Module NewPrint
                 bb = ""
                 .AppendText(aa & Space(50 - Len(aa)) & bb & vbNewLine)
                 ' Bit &H40 selects time slot 2. When it is clear, the slot prints as 1.
-                If (UserPrefs.DMR_Flag0(chanselect) And &H40) = &H40 Then
+                If (UserPrefs.DMR_Flag0(Chan) And &H40) = &H40 Then
                     aa = "2"
                 Else
                     aa = "1"
@@ -1182,7 +1182,7 @@ Partial Module NewPrint
             End If
 
             '			TDMA Mode
-            If (UserPrefs.DMR_Flag0(chanselect) And &H2) = &H2 Then
+            If (UserPrefs.DMR_Flag0(Chan) And &H2) = &H2 Then
                 aa = "On"
                 aa = frmMain.lblTDMAMode.Text & Space(27 - Len(frmMain.lblTDMAMode.Text)) & aa
                 bb = ""

@@ -63,7 +63,13 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintWritesLoadedFilesChannelsToPdf()
         LoadFile()
+        '--- channel 4 is DMR on a repeater, slot 2, while channel 1 is the one selected
+        SelectChannel(0)
+        RadioData.UserPrefs.TypeFlag(3) = 2
+        RadioData.UserPrefs.DMR_Flag0(3) = &HC0
+        RadioData.UserPrefs.DMR_TX_Prim_Contact(3) = 1
         Dim Text As String = Poppler("pdftotext", PrintToPdf())
+        Assert.Matches("Repeater Operation\s+On\s+Slot\s+2\s", Text)
         '--- every channel and section is on the pages, each frequency under its own label
         Dim ch As Integer
         For ch = 0 To 2
