@@ -39,7 +39,7 @@ Partial Module NewPrint
 
         ' A stored 0 selects the analog button's text; any non-zero value selects the DMR button's
         ' text.
-        If Types.RadioData.UserPrefs.MixedChanTX_Mode(chanselect) = 0 Then
+        If Types.RadioData.UserPrefs.MixedChanTX_Mode(Chan) = 0 Then
             TempPrinted = frmMain.rbMixedChanTX_ModeAnalog.Text
         Else
             TempPrinted = frmMain.rbMixedChanTX_ModeDMR.Text
@@ -48,7 +48,7 @@ Partial Module NewPrint
         TempPrinted = frmMain.lblMixedChanTX_Mode.Text & Space(27 - (Len(frmMain.lblMixedChanTX_Mode.Text))) & TempPrinted
         ' The hang time is printed as the raw stored number, then a space, then the unit label's
         ' text. No scaling is applied, so a stored 5 prints as "5" followed by the unit.
-        Temp2 = frmMain.lblMixedChanHangTime.Text & Space(27 - (Len(frmMain.lblMixedChanHangTime.Text))) & Types.RadioData.UserPrefs.MixedChanHangTime(chanselect).ToString & " " & frmMain.lblMixedChanHangTimeUOM.Text
+        Temp2 = frmMain.lblMixedChanHangTime.Text & Space(27 - (Len(frmMain.lblMixedChanHangTime.Text))) & Types.RadioData.UserPrefs.MixedChanHangTime(Chan).ToString & " " & frmMain.lblMixedChanHangTimeUOM.Text
         NL.AppendText(TempPrinted & Space(50 - Len(TempPrinted)) & Temp2 & vbCrLf)
 
         ' TX tone. When DCS is enabled, the code has nine bits: bit 0 of AnaTX_DQC_MSD is the high
@@ -545,7 +545,7 @@ Partial Module NewPrint
         End If
         ' Writes the last partial row. When no TX bit is set, TempPrinted still equals the bare
         ' label and nothing is written, so an empty list prints no line at all.
-        If TempPrinted <> "" Then
+        If Trim(TempPrinted) <> "" Then
             If TempPrinted <> "P1 TX Contact List" Then
                 NL.AppendText(TempPrinted & vbCrLf)
             End If
@@ -557,6 +557,7 @@ Partial Module NewPrint
         ' SetDMRContact is called for all 48 indexes, whatever the mask holds, because its check
         ' comes before the bit test.
         TempPrinted = "RX Group List"
+        PriCount = 0
         If frmMain.SetDMRContact(0) Then
             If (Types.RadioData.UserPrefs.DMR_RX_Contacts(Chan, 0) And 1) = 1 Then
                 'Bit0 = DMR_RX_Contacts
@@ -1098,7 +1099,7 @@ Partial Module NewPrint
             End If
         End If
         ' Same final flush as the TX list, so an RX list with no listed contact prints nothing.
-        If TempPrinted <> "" Then
+        If Trim(TempPrinted) <> "" Then
             If TempPrinted <> "RX Group List" Then
                 NL.AppendText(TempPrinted & vbCrLf)
             End If
@@ -1106,7 +1107,7 @@ Partial Module NewPrint
         ' Repeater mode is read from bit &H80 of DMR_Flag0. When the bit is set, two rows follow:
         ' repeater "On", then the forced slot. When it is clear, only repeater "Off" is printed
         ' and the slot row is left out.
-        If (Types.RadioData.UserPrefs.DMR_Flag0(chanselect) And &H80) = &H80 Then
+        If (Types.RadioData.UserPrefs.DMR_Flag0(Chan) And &H80) = &H80 Then
             'Bit31 'Repeater Mode Enable
             '0 = Simplex (Repeat not allowed)
             '1 = Duplex (Repeat allowed, TX to slot 2)
@@ -1120,7 +1121,7 @@ Partial Module NewPrint
             NL.AppendText(TempPrinted & Space(50 - Len(TempPrinted)) & Temp2 & vbCrLf)
             ' Bit &H40 picks the forced slot: when set it prints 2, when clear it prints 1. The
             ' slot is only reported while repeater mode is on.
-            If (Types.RadioData.UserPrefs.DMR_Flag0(chanselect) And &H40) = &H40 Then
+            If (Types.RadioData.UserPrefs.DMR_Flag0(Chan) And &H40) = &H40 Then
                 'Bit30 - Repeater RX Slot (Force Slot in repeater mode)
                 '0 = Slot 1 Force in repeater Mode
                 '1 = Slot 2 Force in Repeater Mode
@@ -1144,7 +1145,7 @@ Partial Module NewPrint
         End If
         ' The TDMA row is printed for every channel from bit &H2 of DMR_Flag0, whatever the
         ' repeater bit holds.
-        If (Types.RadioData.UserPrefs.DMR_Flag0(chanselect) And &H2) = &H2 Then
+        If (Types.RadioData.UserPrefs.DMR_Flag0(Chan) And &H2) = &H2 Then
             'Bit1 - TDMA Direct Mode (Slot 2 only) - Ignored if bit31=1
             'bits 1=slot 2,   0=No TDMA
             TempPrinted = "On" 'TDMA
