@@ -50,6 +50,8 @@ Partial Module NewPrint
             e.HasMorePages = False
             currentChar = 0
         End If
+        Fmt.Dispose()
+        PrintFont.Dispose()
     End Sub
 
     Private Sub PrintAnalogFreq(ByRef data As t_ConvChnl)
