@@ -156,26 +156,28 @@ Partial Module NewPrint
                 ' as n + 90, e.g. 1 prints "Table 91".
                 If ii = 0 Then
                     j = "Custom  "
-                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
-                    j = j & frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration1) & " sec"
-                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
-                    j = j & frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration2) & " sec"
+                    If RadioData.DecodeInfo(Chan).Tone1 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
+                    j = j & frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration1) & " sec"
+                    If RadioData.DecodeInfo(Chan).Tone2 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
+                    j = j & frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration2) & " sec"
                 Else
                     j = "Table " & ii + 90
                     ' Durations are stored in 1/32 second units, e.g. 64 prints as 2 sec.
                     j = j & "     " & Math.Round(RadioData.TwoToneTable(ii - 1).Tone1, 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration1 / 32, 2) & " sec"
-                    j = j & "     " & Math.Round(CDbl(RadioData.TwoToneTable(ii - 1).Tone2), 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration1 / 32, 2) & " sec"
+                    j = j & "     " & Math.Round(CDbl(RadioData.TwoToneTable(ii - 1).Tone2), 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration2 / 32, 2) & " sec"
                 End If
                 Print_data.DecodeInfo = j
 
                 If RadioData.DecodeInfo(Chan).GroupCall Then
-                    If Not RadioData.EncodeInfo(Chan).Tone1 = 0 Then
+                    j = ""
+                    If Not RadioData.DecodeInfo(Chan).Tone1 = 0 Then
                         j = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
                     End If
                     j = j & frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).DurationAll) & " sec"
                     Print_data.DecodeGroupCall = j
                 End If
                 If RadioData.DecodeInfo(Chan).AllCall Then
+                    j = ""
                     If Not RadioData.DecodeInfo(Chan).ToneAll = 0 Then
                         j = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).ToneAll) & " Hz, "
                     End If
@@ -220,18 +222,18 @@ Partial Module NewPrint
                 ii = RadioData.EncodeInfo(Chan).TwoToneTable
                 If ii = 0 Then
                     j = "Custom       "
-                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then j = j & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
+                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then j = j & frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone1) & " Hz, "
                     l = CStr(RadioData.EncodeInfo(Chan).Duration1 / 32)
                     ' 255 units is 7.96875 sec, and it prints as a flat "8 sec".
                     If l > "7.96" Then j = j & "8 sec" Else j = j & Math.Round(RadioData.EncodeInfo(Chan).Duration1 / 32, 2) & " sec"
-                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
+                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then j = j & "     " & frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone2) & " Hz, "
                     l = CStr(RadioData.EncodeInfo(Chan).Duration2 / 32)
                     If l > "7.96" Then j = j & "8 sec" Else j = j & Math.Round(RadioData.EncodeInfo(Chan).Duration2 / 32, 2) & " sec"
                 Else
                     ' Same table offset as decode: table n prints as n + 90.
                     j = "Table " & ii + 90
                     j = j & "     " & Math.Round(RadioData.TwoToneTable(ii - 1).Tone1, 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration1 / 32, 2) & " sec"
-                    j = j & "     " & Math.Round(CDbl(RadioData.TwoToneTable(ii - 1).Tone2), 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration1 / 32, 2) & " sec"
+                    j = j & "     " & Math.Round(CDbl(RadioData.TwoToneTable(ii - 1).Tone2), 1) & " Hz, " & Math.Round(RadioData.TwoToneTable(ii - 1).Duration2 / 32, 2) & " sec"
 
                 End If
             End If
