@@ -49,7 +49,7 @@ Module Range
             keyint = CByte(Asc(Mid(FieldStr, i, 1)))
             'Goes to GoodKey Function to verify =digit
             'If the key ok, add to the string
-            If goodKey(thisFieldType, keyint) Then
+            If goodKey(thisFieldType, keyint) And Not (keyint = 46 And thisFieldType <> TEXT_FIELD And InStr(newField, ".") > 0) Then
                 newField = newField & Chr(keyint)
             Else
                 Beep()

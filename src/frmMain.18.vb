@@ -70,8 +70,8 @@ Partial Public Class frmMain
 
                         Case Else
                             ' The decimal point is allowed here so tone and duration values can
-                            ' carry a fraction.
-                            If InStr("0123456789.", e.KeyChar) = 0 Then
+                            ' carry a fraction, once: the range check cannot read a second one.
+                            If InStr("0123456789.", e.KeyChar) = 0 Or (e.KeyChar = "." And InStr(sender.Text, ".") > 0 And InStr(sender.SelectedText, ".") = 0) Then
                                 e.Handled = True
                             End If   'only numeric and dp allowed
                     End Select

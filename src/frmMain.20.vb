@@ -103,9 +103,9 @@ Partial Public Class frmMain
                 rtbScan_Leave(sender, New System.EventArgs())
                 OldValue = sender.text
             Case Else
-                ' Only digits and the decimal point get through. Several points are not blocked
-                ' here and are left to the range check.
-                If InStr("0123456789.", e.KeyChar) = 0 Then
+                ' Only digits and one decimal point get through: the range check cannot read a
+                ' second point.
+                If InStr("0123456789.", e.KeyChar) = 0 Or (e.KeyChar = "." And InStr(sender.Text, ".") > 0 And InStr(sender.SelectedText, ".") = 0) Then
                     e.Handled = True   '  Disables all characters except 0-9 and the decimal point.
                 End If
         End Select

@@ -51,6 +51,16 @@ Public Class RadioTabTests
         Box.Text = Text
         Raise(Box, "OnLeave", EventArgs.Empty)
     End Sub
+    '--- keys pressed one by one into the emptied box, which takes each key its KeyPress lets by
+    Private Shared Sub TypeKeys(ByVal Box As RichTextBox, ByVal Typed As String)
+        Raise(Box, "OnEnter", EventArgs.Empty)
+        Box.Text = ""
+        For Each c As Char In Typed
+            Dim Press As New KeyPressEventArgs(c)
+            Raise(Box, "OnKeyPress", Press)
+            If Not Press.Handled Then Box.AppendText(Press.KeyChar)
+        Next
+    End Sub
     Private Shared Sub PickRow(ByVal Grid As DataGridView, ByVal Row As Integer)
         Grid.CurrentCell = Grid.Rows(Row).Cells(0)
         Click(Grid)
@@ -388,7 +398,7 @@ Public Class RadioTabTests
         Frm.cmbPrioirityChannel.SelectedIndex = 3
         If Not Frm.chkPTTJump.Checked Then Click(Frm.chkPTTJump)
         TypeEnter(Frm.rtbScanResDel, "2")
-        TypeEnter(Frm.rtbScan_2, "1.5")
+        TypeKeys(Frm.rtbScan_2, "1..5" & vbCr)       ' a second point is refused
         TypeEnter(Frm.rtbResDelAftTx, "3")
 
         Dim After() As Byte = SaveFile()
