@@ -194,6 +194,7 @@ Partial Public Class frmMain
         ' Ten controls, indexes 0 to 9. The loop and the list fill below both rely on this count.
         dgvAnalogControl.RowCount = 10
         For i As Integer = 0 To 9
+            code = ""
             dgvAnalogControl.Rows(i).Cells(0).Value = RadioData.UserPrefs.ControlName(i)
             ' The code argument is filled in by the call, so it must be read after this line, not
             ' before.
