@@ -218,7 +218,7 @@ Partial Public Class frmMain
 				End If
 				If RadioData.DecodeInfo(Index).AllCall = True Then
 					n = n & vbNewLine & "All " & vbNewLine
-					If RadioData.DecodeInfo(Index).Tone1 Then
+					If RadioData.DecodeInfo(Index).ToneAll Then
 						n = n & Conv2ToneFreq(RadioData.DecodeInfo(Index).ToneAll) & " Hz, "
 					End If
 					n = n & Conv2ToneDuration(RadioData.DecodeInfo(Index).DurationAll) & " sec"
