@@ -202,7 +202,7 @@ Partial Public Class frmMain
             Dot_star_tag = Dot_star_tag & "  Brown Dot"
             loc = 22
         ElseIf (frequency = 464.55F) Then
-            dst_Tag = ", Yellow Dot"
+            dst_Tag = " Yellow Dot"
             Dot_star_tag = Dot_star_tag & "  Yellow Dot"
             loc = 23
         ElseIf (frequency = 467.7625F) Then
