@@ -7,9 +7,9 @@ Partial Public Class frmMain
     Private Sub SetFrequencyTable()
 
         Dim Q As Integer
-        ' Read before Items.Clear, because clearing the list resets SelectedIndex to -1. Restoring
-        ' it at the end needs the old index to be at most N_Table_Freqs, since the setter throws
-        ' for an index past the last item. A -1 restores as no selection.
+        ' Read before Items.Clear, because clearing the list resets SelectedIndex to -1. An old
+        ' index past the last rebuilt item is restored as -1, since the setter throws for it.
+        ' A -1 restores as no selection.
         Dim index = cmbFrqTable.SelectedIndex 'Make sure we return to the original index value.
 
         cmbFrqTable.Items.Clear()
@@ -25,6 +25,7 @@ Partial Public Class frmMain
             cmbFrqTable.Items.RemoveAt(Q)
             Q -= 1
         End While
+        If index > cmbFrqTable.Items.Count - 1 Then index = -1
         cmbFrqTable.SelectedIndex = index 'Set to original index value.
 
     End Sub

@@ -96,6 +96,8 @@ Public Class DataModelTests
                 Form.TabControl_Main.SelectedIndex = t
                 Application.DoEvents()
             Next
+            '--- the last table frequency stays chosen while the next model, with fewer, loads
+            Form.cmbFrqTable.SelectedIndex = Form.cmbFrqTable.Items.Count - 1
         Next
     End Sub
 
