@@ -463,6 +463,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
 
+        ' The port raises this event on a worker thread, so the work is passed to the form's thread.
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New System.IO.Ports.SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
+            Return
+        End If
+
         Dim BTR As Integer
 
         If mradioTerminal.Checked = True Then
