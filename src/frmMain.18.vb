@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
         ' These tone, duration and call-code fields share one filter. The three code fields take
         ' tone characters, and the rest take digits and a decimal point.
-        If (j = rtbDecode1stTone.Name) OrElse (j = rtbDecode2ndTone.Name) OrElse (j = rtbDecodeAllCallTone.Name) OrElse (j = rtbDecode1stDur.Name) OrElse (j = rtbDecode2ndDur.Name) OrElse (j = rtbDecodeAllCallDur.Name) OrElse (j = rtbDecodeUnitCode.Name) OrElse (j = rtbGrpCall.Name) OrElse (j = rtbAllCall.Name) OrElse (j = rtbCALLTONEDuration.Name) OrElse (j = rtbEditAnalogToneDur2.Name) OrElse (j = rtbEditAnalogToneDur1.Name) Then
+        If (j = rtbDecode1stTone.Name) OrElse (j = rtbDecode2ndTone.Name) OrElse (j = rtbDecodeAllCallTone.Name) OrElse (j = rtbDecode1stDur.Name) OrElse (j = rtbDecode2ndDur.Name) OrElse (j = rtbDecodeAllCallDur.Name) OrElse (j = rtbDecodeUnitCode.Name) OrElse (j = rtbGrpCall.Name) OrElse (j = rtbAllCall.Name) OrElse (j = rtbCALLTONEDuration.Name) OrElse (j = rtbEditAnalogToneDur2.Name) OrElse (j = rtbEditAnalogToneDur1.Name) OrElse (j = rtbEditAnalogTone1.Name) OrElse (j = rtbEditAnalogTone2.Name) Then
 
             Select Case e.KeyChar  'check key pressed
                 ' Backspace needs its own empty case so it passes through untouched. Otherwise
