@@ -112,7 +112,7 @@ Partial Public Class frmMain
         ElseIf VariableName = rtbDecode1stDur.Name Or VariableName = rtbDecode2ndDur.Name Or VariableName = rtbDecodeAllCallDur.Name Then
             ' Snaps to 1/32 s before the range check, so the snapped value is what gets checked.
             ' For example, 1.51 gives 48.32, which the Integer holds as 48, shown as 1.5.
-            tmp = sender.Text * 32
+            tmp = Val(sender.Text) * 32
             sender.Text = CStr(Math.Round(tmp / 32, 2))
             If (sender.tag <> "") Then
                 If CompareMinMaxRTB(sender) Then

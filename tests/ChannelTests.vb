@@ -203,11 +203,12 @@ Public Class ChannelTests
     End Sub
 
     '--- DTMF paging decode with a group call; a channel click while the panel is open closes it
-    '--- through its OK
+    '--- through its OK. A two-tone duration cleared first is refused and the last one stays.
     <Fact>
     Public Sub PagingDecodeIsSavedAndReopened()
         Dim Image() As Byte = Nothing
         Dim Shown() As String = Nothing
+        Dim Cleared As String = Nothing
         Dim Boxes = Answering(DialogResult.OK,
             Sub()
                 OpenDefault(LANRERO477DMR)
@@ -215,6 +216,9 @@ Public Class ChannelTests
                 ChangeType(1)
                 TypeEnter(Frm.rtbRxFreq, "446.3")
                 Handler("cmdPagingDecode_Click", Frm.cmdPagingDecode)
+                Frm.rbRXInbandANI_2Tone.Checked = True
+                TypeEnter(Frm.rtbDecode1stDur, "")
+                Cleared = Frm.rtbDecode1stDur.Text
                 Frm.rbRXInbandANI_DTMF.Checked = True
                 Frm.chkGroupCallPagDec.Checked = True
                 Handler("chkRingToneEnable_Click", Frm.chkGroupCallPagDec)
@@ -229,7 +233,8 @@ Public Class ChannelTests
                 Shown = {Frm.cmdPagingDecode.Text, CStr(Frm.rbRXInbandANI_DTMF.Checked), Frm.rtbDecodeUnitCode.Text, Frm.rtbGrpCall.Text, Frm.rtbResetTime.Text}
                 Handler("cmdPagingDecodeOK_Click", Frm.cmdPagingDecodeOK)
             End Sub)
-        Assert.Empty(Boxes)
+        Assert.Equal({"Out of Range!"}, Boxes)
+        Assert.Equal("1", Cleared)
         Dim a As Integer = Addr(8, 0)
         Assert.Equal(&H20, Image(a + EE_Off_AnaRXFlag) And &H30)
         Assert.Equal(&H60, Image(a + EE_Off_AnaInbandDecodeFlag) And &H60)
