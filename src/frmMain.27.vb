@@ -18,7 +18,7 @@ Partial Public Class frmMain
         Dim Dur2 As String
 
         ' Reading stays raised while controls are filled so RXInbandANI_CheckedChanged returns at
-        ' once instead of resetting fields to defaults; cases 1 to 3 lower it just before their
+        ' once instead of resetting fields to defaults; cases 0 to 3 lower it just before their
         ' explicit call to that handler.
         Reading = True
         With cmb2ToneDecodeTable
@@ -56,6 +56,7 @@ Partial Public Class frmMain
         Select Case RadioData.UserPrefs.RXInbandANIMode(chanselect)
             Case 0
                 rbRXInbandANI_None.Checked = True
+                Reading = False
                 Call RXInbandANI_CheckedChanged(rbRXInbandANI_None, New System.EventArgs)
                 rtbDecode1stTone.Text = ""
                 rtbDecode1stDur.Text = ""
