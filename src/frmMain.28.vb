@@ -31,7 +31,7 @@ Partial Public Class frmMain
             If rtbDecode1stDur.Text <> "" Then
                 ' Durations are capped at 7.96 before scaling by 32. For example, 1.5 stores 48
                 ' and the cap stores 254.72.
-                If rtbDecode1stDur.Text > "7.96" Then
+                If CDbl(rtbDecode1stDur.Text) > 7.96 Then
                     RadioData.UserPrefs.Inband_2Tone_Dec1stToneDur(chanselect) = CSng("7.96") * 32
                 Else
                     RadioData.UserPrefs.Inband_2Tone_Dec1stToneDur(chanselect) = CDbl(rtbDecode1stDur.Text) * 32
@@ -41,7 +41,7 @@ Partial Public Class frmMain
             RadioData.UserPrefs.Inband_2Tone_Decode2ndTone(chanselect) = 3000000 / CDbl(rtbDecode2ndTone.Text)
 
             If rtbDecode2ndDur.Text <> "" Then
-                If rtbDecode2ndDur.Text > "7.96" Then
+                If CDbl(rtbDecode2ndDur.Text) > 7.96 Then
                     RadioData.UserPrefs.Inband_2Tone_Dec2ndToneDur(chanselect) = CSng("7.96") * 32
                 Else
                     RadioData.UserPrefs.Inband_2Tone_Dec2ndToneDur(chanselect) = CDbl(rtbDecode2ndDur.Text) * 32
@@ -56,7 +56,7 @@ Partial Public Class frmMain
             rtbDecode2ndTone.Text = Math.Round(RadioData.TwoToneTable(Index - 1).Tone2, 1)
 
             rtbDecode1stDur.Text = Conv2ToneDuration(RadioData.TwoToneTable(Index - 1).Duration1)
-            rtbDecode2ndDur.Text = Conv2ToneDuration(RadioData.TwoToneTable(Index - 1).Duration1)
+            rtbDecode2ndDur.Text = Conv2ToneDuration(RadioData.TwoToneTable(Index - 1).Duration2)
             pnlPrimaryTones.Enabled = False
         End If
 
@@ -70,12 +70,14 @@ Partial Public Class frmMain
         pnlDTMFDecode1.Enabled = False
         pnl2ToneDecode1.Enabled = True
 
-        ' These four stores run after either branch, so every path ends by deriving the tone and
-        ' duration values from the box text. The text must parse as a number here.
-        RadioData.UserPrefs.Inband_2Tone_Decode1stTone(chanselect) = 3000000 / CDbl(rtbDecode1stTone.Text)
-        RadioData.UserPrefs.Inband_2Tone_Dec1stToneDur(chanselect) = 32 * CDbl(rtbDecode1stDur.Text)
-        RadioData.UserPrefs.Inband_2Tone_Decode2ndTone(chanselect) = 3000000 / CDbl(rtbDecode2ndTone.Text)
-        RadioData.UserPrefs.Inband_2Tone_Dec2ndToneDur(chanselect) = 32 * CDbl(rtbDecode2ndDur.Text)
+        ' These four stores run only for table entries, deriving the tone and duration values
+        ' from the box text filled above. The text must parse as a number here.
+        If Index <> 0 Then
+            RadioData.UserPrefs.Inband_2Tone_Decode1stTone(chanselect) = 3000000 / CDbl(rtbDecode1stTone.Text)
+            RadioData.UserPrefs.Inband_2Tone_Dec1stToneDur(chanselect) = 32 * CDbl(rtbDecode1stDur.Text)
+            RadioData.UserPrefs.Inband_2Tone_Decode2ndTone(chanselect) = 3000000 / CDbl(rtbDecode2ndTone.Text)
+            RadioData.UserPrefs.Inband_2Tone_Dec2ndToneDur(chanselect) = 32 * CDbl(rtbDecode2ndDur.Text)
+        End If
 
 
     End Sub
