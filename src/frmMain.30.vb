@@ -165,7 +165,7 @@ Partial Public Class frmMain
                 RadioData.UserPrefs.ControlEnType(ControlSelect) = 2
                 ' This is the inverse of the display formula. For example, 1000 Hz is stored as
                 ' 3000.
-                RadioData.UserPrefs.Cntl2Tone_Enc1stTone(ControlSelect) = 3000000 / Val(rtbEditAnalogTone1.Text)
+                If Val(rtbEditAnalogTone1.Text) <> 0 Then RadioData.UserPrefs.Cntl2Tone_Enc1stTone(ControlSelect) = 3000000 / Val(rtbEditAnalogTone1.Text)
                 ' Val reads only the leading number and gives 0 for text that is not a number. The
                 ' result is capped at 255, so the displayed duration tops out at 7.97. For
                 ' example, 0.1 becomes 3 after rounding and is shown back as 0.09.
@@ -177,7 +177,7 @@ Partial Public Class frmMain
                 rtbEditAnalogToneDur1.Text = Math.Round(RadioData.UserPrefs.Cntl2ToneEnc1stToneDur(ControlSelect) / 32, 2, MidpointRounding.AwayFromZero).ToString()
                 rtbEditAnalogToneDur1.SelectionAlignment = System.Windows.Forms.HorizontalAlignment.Center
 
-                RadioData.UserPrefs.Cntl2Tone_Encode2ndTone(ControlSelect) = 3000000 / Val(rtbEditAnalogTone2.Text)
+                If Val(rtbEditAnalogTone2.Text) <> 0 Then RadioData.UserPrefs.Cntl2Tone_Encode2ndTone(ControlSelect) = 3000000 / Val(rtbEditAnalogTone2.Text)
                 Transfer = Val(rtbEditAnalogToneDur2.Text) * 32
                 If Transfer > 255 Then
                     Transfer = 255

@@ -350,7 +350,13 @@ Public Class RadioTabTests
         Assert.Equal("SIREN", Frm.rtbEditAnalogCntlName.Text)
         Assert.Equal(2, Frm.cmbEditAnalogCntlType.SelectedIndex)
 
+        ' a custom 2-tone control saved before its tones are typed
+        PickRow(Frm.dgvAnalogControl, 4)
+        Frm.cmbEditAnalogCntlType.SelectedIndex = 2
+        Frm.cmdAnalogControlsSave.PerformClick()
+
         Dim After() As Byte = SaveFile()
+        Assert.Equal(2, After(EE_ControlName + 16 * 4 + EE_Off_ControlEnType))
         Dim Rec As Integer = EE_ControlName + 16 * 2
         Assert.Equal("GATE", Ascii(After, Rec, 8))
         Assert.Equal(4, After(Rec + EE_Off_ControlEnType))
