@@ -69,6 +69,7 @@ Partial Public Class frmMain
             If model = "Unrecognized" Then 'User needs to update programmer!
                 Beep()
                 MsgBox("Radio Model is not recognized!  Update Programmer!", MsgBoxStyle.Critical, "New Model!")
+                Reading = False
                 Me.Show()
                 ResetStatusBar()
                 Me.Cursor = Cursors.Default
@@ -113,6 +114,10 @@ Partial Public Class frmMain
                     TabControl_Main.Focus()
                 Else
                     MsgBox("Error reading radio.", , "Error Reading Radio.")
+                    ResetStatusBar()
+                    Me.Cursor = Cursors.Default
+                    EnableMenus("")
+                    Reading = False
                     Exit Function
                 End If
                 WaitForModel = False

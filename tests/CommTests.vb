@@ -15,6 +15,11 @@ Public Class CommTests
             Assert.Equal("RADIOCH1", RadioData.UserPrefs.ChanName(0))
             Assert.Equal("RADIOCH1", Frm.dgvChSelect.Rows(0).Cells(0).Value)
             Assert.Empty(Radio.Seen)
+            '--- a model the programmer does not know is refused and leaves no read going
+            Radio.Poke(EE_EERADMOD, ChrW(99))
+            Assert.False(Frm.ReadRadio())
+            Assert.Contains("New Model!", Radio.Seen)
+            Assert.False(Reading)
         End Using
     End Sub
 
