@@ -55,9 +55,8 @@ Partial Public Class frmMain
 
         Init_Freq_Table_NB2()
         Init_TwoTone_Table()
-        ' StartThread runs DetectUSB.FindPorts on a second thread, and its FoundUSB handler
-        ' changes menus. Turning this check off stops Windows Forms from throwing on that
-        ' cross-thread access, so it must be set before StartThread runs.
+        ' StartThread runs DetectUSB.FindPorts on a second thread. Its FoundUSB handler passes the
+        ' menu changes to the form's thread, so they no longer rely on this check being off.
         CheckForIllegalCrossThreadCalls = False
 
 
@@ -126,7 +125,11 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub FoundUSBEventHandler()
-        EnableMenus_wComm()
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf EnableMenus_wComm))
+        Else
+            EnableMenus_wComm()
+        End If
     End Sub
 
 #End Region
@@ -168,8 +171,8 @@ Partial Public Class frmMain
         Next
 
         If comavail Then
-            ' Only ports 1 to 50 are listed, even though up to 256 entries are cleared and stored.
-            For ThisPort = 1 To 50
+            ' Every stored port from 1 to the upper bound of AvComPorts is listed.
+            For ThisPort = 1 To UBound(AvComPorts)
                 If AvComPorts(ThisPort) Then
                     If AvComPorts(ThisPort) Then
                         sender.Items.Add("COM " & AvComPorts(ThisPort))
@@ -224,14 +227,17 @@ Partial Public Class frmMain
             If Len(Dir$(MyPath & "\rcps.ini", FileAttribute.Normal)) Then
                 fileno = FreeFile()
                 FileOpen(fileno, MyPath & "\rcps.ini", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
-                FileGet(fileno, IniData)
+                Try
+                    FileGet(fileno, IniData)
+                Finally
+                    FileClose(fileno)
+                End Try
                 CurrComPort = IniData.CurrComPort
                 CurrFingerCode = RTrim(IniData.CurrFingerCode)
                 ModelName = RTrim(IniData.ModelName)
                 ComSpeed = RTrim(CStr(IniData.ComSpeed))
                 iniCfg1 = IniData.iniCfg1
                 iniCfg2 = IniData.iniCfg2
-                FileClose(fileno)
 
                 ' A saved port of 0 or above 256 makes the settings file be rewritten with
                 ' defaults.
@@ -263,8 +269,8 @@ Partial Public Class frmMain
     Public Sub FixRCPSfile(ByVal sender As Object)
         Dim fileno As Integer
 
-        ' This takes the single character after "COM " in the first list item, so "COM 3" gives 3.
-        CurrComPort = Mid(sender.Items.Item(0), 5, 1)
+        ' This takes the text after "COM " in the first list item, so "COM 3" gives 3.
+        CurrComPort = Mid(sender.Items.Item(0), 5)
         CurrFingerCode = "ATE"
         ModelName = "DTXM-X60"
         ' These default settings are written to rcps.ini in place of a missing or out-of-range
