@@ -193,6 +193,10 @@ Partial Public Class frmMain
                 hsbFreqAdjust.Enabled = False
 
             Case "Tone"
+                If NowTuning = 5 Then
+                    rtbQCDevNB.Text = Str(OldValue)
+                    rtbQCDevNB.SelectionAlignment = HorizontalAlignment.Center
+                End If
                 rbQCDevNB.Enabled = True
                 _cmdSave_3.Enabled = False
                 cmdCancel_3.Enabled = False
@@ -305,6 +309,23 @@ Partial Public Class frmMain
                     rtbAnalogPwr.Text = OldValue
                     rtbAnalogPwr.SelectionAlignment = HorizontalAlignment.Center
                 End If
+                rbSqHys.Enabled = True
+                rbDMR_RSSI_Detect.Enabled = True
+                rbCS_Thresh.Enabled = True
+                rbCODEC_RX_GAIN.Enabled = True
+                rbCODEC_TX_GAIN.Enabled = True
+                rbDMR_HANGTIME.Enabled = True
+                rtbSqHys.Enabled = False
+                rtbDMR_RSSI_Detect.Enabled = False
+                rtbCS_Thresh.Enabled = False
+                rtbCODEC_RX_GAIN.Enabled = False
+                rtbCODEC_TX_GAIN.Enabled = False
+                rtbDMR_HANGTIME.Enabled = False
+                _cmdSave_6.Enabled = False
+                _cmdCancel_6.Enabled = False
+                _cmdTune_6.Enabled = True
+                _cmdTune_6.Focus()
+                _hsbAdjust_6.Enabled = False
 
         End Select
 
@@ -479,7 +500,7 @@ Partial Public Class frmMain
                 rtbFreqAdj.SelectionAlignment = HorizontalAlignment.Center
                 NewCommand = formattedHex(CByte(hsbFreqAdjust.Value), 2) ' only send this value to radio
             ElseIf NowTuning = 2 Then   ' Digital Freq
-                NewCommand = formattedHex(CByte(255 + hsbFreqAdjust.Value + 1), 2) ' only send this value to radio
+                NewCommand = formattedHex(CByte(hsbFreqAdjust.Value), 2) ' only send this value to radio
             End If
 
         End If
