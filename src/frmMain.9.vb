@@ -113,6 +113,9 @@ Partial Public Class frmMain
             If rbVoiceNB.Checked Then
                 rtbVoiceNB.Text = Str(hsVoice.Value)
                 rtbVoiceNB.SelectionAlignment = HorizontalAlignment.Center
+            ElseIf rbQCDevNB.Checked Then
+                rtbQCDevNB.Text = Str(hsVoice.Value)
+                rtbQCDevNB.SelectionAlignment = HorizontalAlignment.Center
             ElseIf rbVoiceQCNB.Checked Then
                 rtbVoiceQCNB.Text = Str(hsVoice.Value)
                 rtbVoiceQCNB.SelectionAlignment = HorizontalAlignment.Center
