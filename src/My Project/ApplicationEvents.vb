@@ -1,5 +1,5 @@
 '---------------------------------------------------------------------------------------
-'--- Command line: "/f" sets ProgramDefaults (shows the factory button, frmMain.6.vb)
+'--- Command line: "/f" sets ProgramDefaults (shows the factory button, frmMain.LoadAndFileMenu.vb)
 '---------------------------------------------------------------------------------------
 Namespace My
 
