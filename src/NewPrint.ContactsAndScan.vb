@@ -290,8 +290,8 @@ Partial Module NewPrint
                 End If
             End If
             ' This writes out whatever is left in the last line of names.
-            If s1 <> "" Then
-                If s1 <> frmMain.lblScanChannels.Text & "  " AndAlso s1 <> Space(Len(frmMain.lblScanChannels.Text) + 2) Then .AppendText(s1 & ControlChars.NewLine)
+            If Trim(s1) <> "" Then
+                If s1 <> frmMain.lblScanChannels.Text & "  " Then .AppendText(s1 & ControlChars.NewLine)
             End If
             s1 = frmMain.lblScanOptions.Text
             .AppendText(s1 & ControlChars.NewLine)
