@@ -2,13 +2,15 @@ Public Class DetectUSB
     Public Event FoundUSB()
 
     ''' <summary>
-    ''' Repeats the WMI search until FindPorts2 sets USBComPort to a nonzero port, so FoundUSB is
-    ''' raised only after a port number is known.
+    ''' Repeats the WMI search, a quarter second apart, until FindPorts2 sets USBComPort to a nonzero
+    ''' port (or the form, closing, sets it to -1), so FoundUSB is raised only after a port number is
+    ''' known.
     ''' </summary>
     Public Sub FindPorts()
         USBComPort = 0
         Do While USBComPort = 0
             Call FindPorts2()
+            If USBComPort = 0 Then Threading.Thread.Sleep(250)
         Loop
         If USBComPort > 0 Then
             RaiseEvent FoundUSB()

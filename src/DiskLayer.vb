@@ -249,9 +249,9 @@ ErrorHandler:
         Catch E As Exception
             ' Let the user know what went wrong.
             Console.WriteLine("The file could not be read:")
-            ' Read errors go only to the console; outBuf still receives what was parsed and True
-            ' is returned.
+            ' Read errors go only to the console; outBuf keeps what it held and False is returned.
             Console.WriteLine(E.Message)
+            Return False
         End Try
         outBuf = FWbuffer
         Return True

@@ -321,9 +321,9 @@ Partial Module NewPrint
             S2 = frmMain.lblResDelAftTx.Text & Space(32 - Len(frmMain.lblResDelAftTx.Text)) & S2 & frmMain.lblResDelAftTxUOM.Text
             .AppendText(s1 & Space(50 - Len(s1)) & S2 & ControlChars.NewLine)
             s1 = frmMain.chkChnlBlocking.Text & Space(32 - Len(frmMain.chkChnlBlocking.Text)) & IIf(ScanInfo.ChanLockout = True, "Yes", "No")
-            ' ChanCount still holds the number of names left on the last channel line here, so
-            ' this index is 0 to 5. Any nonzero result of the And 64 test prints Yes.
-            S2 = frmMain.chkTxInhibit.Text & Space(32 - Len(frmMain.chkTxInhibit.Text)) & IIf(UserPrefs.RadioFlag(ChanCount) And 64, "Yes", "No")
+            ' The channel page's TX inhibit box shows the selected channel's flag, so that channel's
+            ' flag is printed.
+            S2 = frmMain.chkTxInhibit.Text & Space(32 - Len(frmMain.chkTxInhibit.Text)) & IIf(UserPrefs.RF_TxInhibitEn(chanselect), "Yes", "No")
             .AppendText(s1 & Space(50 - Len(s1)) & S2 & ControlChars.NewLine)
 
             ' When priority scan is enabled, three rows are printed. When it is disabled, a single

@@ -158,21 +158,20 @@ Partial Module NewPrint
                         Case Else
                             TypeFlag = ""
                     End Select
-                    ' RadioFlag bits: 128 is clear-to-talk, 64 is TX inhibit, 32 is roger beep, 2
-                    ' is monitor lockout and 8 is scan resume. Under Option Strict Off, any
-                    ' nonzero And result counts as True in IIf.
-                    Temp = frmMain.chkTxClearToTalkEna.Text & Space(27 - Len(frmMain.chkTxClearToTalkEna.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 128, "Yes", "No")
+                    ' The flags come from the per-flag fields that SaveChannel stores from the
+                    ' channel page, not from the RadioFlag byte as it was read.
+                    Temp = frmMain.chkTxClearToTalkEna.Text & Space(27 - Len(frmMain.chkTxClearToTalkEna.Text)) & IIf(RadioData.UserPrefs.RF_TXBeepEn(ChanNum), "Yes", "No")
                     Select Case RadioData.UserPrefs.TypeFlag(ChanNum)
                         Case 2
                             ' On DMR channels, the TX inhibit line appears only when DMR_BCLO_En
                             ' is set. Analog and mixed channels always show it.
                             If DMR_BCLO_En Then
-                                TypeFlag = frmMain.chkTxInhibit.Text & Space(27 - Len(frmMain.chkTxInhibit.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 64, "Yes", "No")
+                                TypeFlag = frmMain.chkTxInhibit.Text & Space(27 - Len(frmMain.chkTxInhibit.Text)) & IIf(RadioData.UserPrefs.RF_TxInhibitEn(ChanNum), "Yes", "No")
                             Else
                                 TypeFlag = ""
                             End If
                         Case 1, 3
-                            TypeFlag = frmMain.chkTxInhibit.Text & Space(27 - Len(frmMain.chkTxInhibit.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 64, "Yes", "No")
+                            TypeFlag = frmMain.chkTxInhibit.Text & Space(27 - Len(frmMain.chkTxInhibit.Text)) & IIf(RadioData.UserPrefs.RF_TxInhibitEn(ChanNum), "Yes", "No")
                         Case Else
                             TypeFlag = ""
                     End Select
@@ -181,11 +180,11 @@ Partial Module NewPrint
                     ' The second column of each option row starts at position 50.
                     .AppendText(Temp & Space(50 - Len(Temp)) & TypeFlag & vbCrLf)
 
-                    Temp = frmMain.chkRxRogerBeep.Text & Space(27 - Len(frmMain.chkRxRogerBeep.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 32, "Yes", "No")
-                    TypeFlag = frmMain.chkMonitorLO.Text & Space(27 - Len(frmMain.chkMonitorLO.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 2, "Yes", "No")
+                    Temp = frmMain.chkRxRogerBeep.Text & Space(27 - Len(frmMain.chkRxRogerBeep.Text)) & IIf(RadioData.UserPrefs.RF_RxRogerBeep(ChanNum), "Yes", "No")
+                    TypeFlag = frmMain.chkMonitorLO.Text & Space(27 - Len(frmMain.chkMonitorLO.Text)) & IIf(RadioData.UserPrefs.RF_MonitorLO_En(ChanNum), "Yes", "No")
                     .AppendText(Temp & Space(50 - Len(Temp)) & TypeFlag & vbCrLf)
 
-                    Temp = frmMain.chkScanResume.Text & Space(27 - Len(frmMain.chkScanResume.Text)) & IIf(RadioData.UserPrefs.RadioFlag(ChanNum) And 8, "Yes", "No")
+                    Temp = frmMain.chkScanResume.Text & Space(27 - Len(frmMain.chkScanResume.Text)) & IIf(RadioData.UserPrefs.RF_ScanResumeEn(ChanNum), "Yes", "No")
                     ' Analog and DMR squelch are both printed whatever the channel type.
                     TypeFlag = frmMain.lblSquelchAnalog.Text & " " & frmMain.lblSquelcAnalog.Text & Space(3) & RadioData.UserPrefs.AnaSquelch(ChanNum).ToString & Space(5) & frmMain.lblSquelchDMR.Text & Space(3) & RadioData.UserPrefs.DMRSquelch(ChanNum).ToString
                     .AppendText(Temp & Space(50 - Len(Temp)) & TypeFlag & vbCrLf)
@@ -334,25 +333,25 @@ Partial Module NewPrint
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             ' IDCODE values are stored in tenths of a hertz, so 12345 prints as 1234.5 Hz.
             Chan = Space(5) & "0" & Space(32 - Len(Space(5) & "0")) & CStr(RadioData.IDCodeTable.IDCODE(0) / 10) & " Hz"
-            Temp = Space(5) & "8" & Space(32 - Len(Space(5) & "8")) & CStr(RadioData.IDCodeTable.IDCODE(7) / 10) & " Hz"
+            Temp = Space(5) & "8" & Space(32 - Len(Space(5) & "8")) & CStr(RadioData.IDCodeTable.IDCODE(8) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "1" & Space(32 - Len(Space(5) & "1")) & CStr(RadioData.IDCodeTable.IDCODE(1) / 10) & " Hz"
-            Temp = Space(5) & "9" & Space(32 - Len(Space(5) & "9")) & CStr(RadioData.IDCodeTable.IDCODE(8) / 10) & " Hz"
+            Temp = Space(5) & "9" & Space(32 - Len(Space(5) & "9")) & CStr(RadioData.IDCodeTable.IDCODE(9) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "2" & Space(32 - Len(Space(5) & "2")) & CStr(RadioData.IDCodeTable.IDCODE(2) / 10) & " Hz"
-            Temp = Space(5) & "A" & Space(32 - Len(Space(5) & "A")) & CStr(RadioData.IDCodeTable.IDCODE(9) / 10) & " Hz"
+            Temp = Space(5) & "A" & Space(32 - Len(Space(5) & "A")) & CStr(RadioData.IDCodeTable.IDCODE(10) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "3" & Space(32 - Len(Space(5) & "3")) & CStr(RadioData.IDCodeTable.IDCODE(3) / 10) & " Hz"
-            Temp = Space(5) & "B" & Space(32 - Len(Space(5) & "B")) & CStr(RadioData.IDCodeTable.IDCODE(10) / 10) & " Hz"
+            Temp = Space(5) & "B" & Space(32 - Len(Space(5) & "B")) & CStr(RadioData.IDCodeTable.IDCODE(11) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "4" & Space(32 - Len(Space(5) & "4")) & CStr(RadioData.IDCodeTable.IDCODE(4) / 10) & " Hz"
-            Temp = Space(5) & "C" & Space(32 - Len(Space(5) & "C")) & CStr(RadioData.IDCodeTable.IDCODE(11) / 10) & " Hz"
+            Temp = Space(5) & "C" & Space(32 - Len(Space(5) & "C")) & CStr(RadioData.IDCodeTable.IDCODE(12) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "5" & Space(32 - Len(Space(5) & "5")) & CStr(RadioData.IDCodeTable.IDCODE(5) / 10) & " Hz"
-            Temp = Space(5) & "D" & Space(32 - Len(Space(5) & "D")) & CStr(RadioData.IDCodeTable.IDCODE(12) / 10) & " Hz"
+            Temp = Space(5) & "D" & Space(32 - Len(Space(5) & "D")) & CStr(RadioData.IDCodeTable.IDCODE(13) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "6" & Space(32 - Len(Space(5) & "6")) & CStr(RadioData.IDCodeTable.IDCODE(6) / 10) & " Hz"
-            Temp = "  Repeat" & Space(32 - Len("  Repeat")) & CStr(RadioData.IDCodeTable.IDCODE(12) / 10) & " Hz"
+            Temp = "  Repeat" & Space(32 - Len("  Repeat")) & CStr(RadioData.IDCodeTable.IDCODE(14) / 10) & " Hz"
             .AppendText(Chan & Space(50 - Len(Chan)) & Temp & vbCrLf)
             Chan = Space(5) & "7" & Space(32 - Len(Space(5) & "7")) & CStr(RadioData.IDCodeTable.IDCODE(7) / 10) & " Hz"
             Temp = ""

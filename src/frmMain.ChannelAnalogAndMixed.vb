@@ -149,7 +149,7 @@ Partial Public Class frmMain
         Dim DQCcode As Short
         Dim ByteArray() As Byte 'Pointer to an 8 bit flag register
 
-        rtbRepeaterAddress.Text = RadioData.UserPrefs.RepAddress(chanselect).ToString
+        RadioData.UserPrefs.RepAddress(chanselect) = Val(rtbRepeaterAddress.Text)
         rtbRepeaterAddress.SelectionAlignment = HorizontalAlignment.Center
 
         pnlChanDMR_TX.Visible = True
@@ -171,9 +171,9 @@ Partial Public Class frmMain
         End If
 
 
-        ' CByte throws on text that is not a number or lies outside 0-255, so the hang time box
-        ' must hold a valid byte before saving.
-        RadioData.UserPrefs.MixedChanHangTime(chanselect) = CByte(rtbMixedChanHangTime.Text)
+        ' Val reads an emptied box as 0, as leaving the box would; its two digits stay within a
+        ' byte.
+        RadioData.UserPrefs.MixedChanHangTime(chanselect) = CByte(Val(rtbMixedChanHangTime.Text))
 
         'Write to RX CTCSS/DQC parameters
         tempInt = cmbRxScc.SelectedIndex

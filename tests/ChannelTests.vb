@@ -330,6 +330,10 @@ Public Class ChannelTests
         Assert.Equal(4, Frm.cmbTX_ColorCode.SelectedIndex)
         Assert.Equal("Bob Individual Call", Frm.cmbDMR_TX_Prim_Contact.Text)
         Assert.Equal(10, Frm.cmbTxScc.SelectedIndex)
+        '--- the hang time box emptied, then File > Save: saved as 0, as leaving the box gives
+        Frm.rtbMixedChanHangTime.Text = ""
+        Assert.True(Frm.SaveChannel())
+        Assert.Equal(0, CInt(RadioData.UserPrefs.MixedChanHangTime(10)))
     End Sub
 
     '--- the P1 TX contact list of a DMR channel: contacts 2 and 20 ticked

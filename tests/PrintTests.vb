@@ -68,8 +68,21 @@ Public Class PrintTests
         RadioData.UserPrefs.TypeFlag(3) = 2
         RadioData.UserPrefs.DMR_Flag0(3) = &HC0
         RadioData.UserPrefs.DMR_TX_Prim_Contact(3) = 1
+        '--- the selected channel's TX inhibit is ticked (not yet saved), the scan list holds
+        '--- channel 1 alone and the Selcall codes 0 to Repeat are 1000 to 1014 Hz
+        Frm.chkTxInhibit.Checked = True
+        RadioData.ScanInfo.List = 1
+        Dim i As Integer
+        For i = 0 To 14
+            RadioData.IDCodeTable.IDCODE(i) = 10000 + 10 * i
+        Next
         Dim Text As String = Poppler("pdftotext", PrintToPdf())
         Assert.Matches("Repeater Operation\s+On\s+Slot\s+2\s", Text)
+        Assert.Matches(Names(0) & "\s+Type Analog((?!TX Inhibit)[\s\S])*TX Inhibit\s+Yes", Text)
+        Assert.Matches("Busy Channel Blocking\s+\w+\s+Busy Channel TX Inhibit\s+Yes", Text)
+        For i = 8 To 14
+            Assert.Matches(If(i = 14, "Repeat", Hex(i)) & "\s+" & (1000 + i) & " Hz", Text)
+        Next
         '--- every channel and section is on the pages, each frequency under its own label
         Dim ch As Integer
         For ch = 0 To 2
